@@ -1,21 +1,6 @@
 Module INI
     'paramentros 
 
-    'STRING SECTION, STRING LINHA, IA LER O VALOR, STRING VALOR, ARQUIVO 
-    Declare Function WritePrivateProfileString Lib "kernel32.dll" Alias _
-    "WritePrivateProfileString" (ByVal lpApplicationName As String, _
-            ByVal lpKeyName As String, ByVal lpString As String, _
-            ByVal lpFileName As String) As Integer
-
-
-    'STRING SECTION, STRING LINHA, STRING VALOR, OBJETO RETURN STRING, IA LER O VALOR, ARQUIVO 
-    Declare Function GetPrivateProfileString Lib "kernel32.dll" Alias _
-   "GetPrivateProfileString" (ByVal lpAppName As String, _
-           ByVal lpKeyName As String, ByVal lpDefault As String, _
-           ByVal lpReturnedString As _
-           System.Text.StringBuilder, ByVal nSize As Int32, _
-           ByVal lpFileName As String) As Integer
-
     ''' <summary>
     ''' Reads one key from a section of the given file through the Windows API into a 255-character
     ''' buffer. A missing key or file yields the empty default. The API stops at the buffer size, so

@@ -1,5 +1,6 @@
 Imports UOL.PAGSEGURO
 Imports System.Windows.Forms
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmcadastroemails
     Inherits System.Windows.Forms.Form
 
@@ -85,4 +86,11 @@ Partial Public Class frmcadastroemails
     Friend WithEvents cmdbusca As System.Windows.Forms.Button
     Friend WithEvents txtbusca As System.Windows.Forms.TextBox
     Friend WithEvents cmdsaiaguardando As System.Windows.Forms.Button
+    Private components As System.ComponentModel.IContainer
+    Dim classebuscaprodutos As New Dadosprodutos
+    Dim classebuscaemail As New Dadosemails
+    Dim classebuscacompras As New Dadoscompras
+    Dim classebuscadisparos As New Dadosdisparos
+    Dim code As String = "" 'texto do captcha
+    Dim rand As New Random
 End Class

@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmenviaemails
     Inherits System.Windows.Forms.Form
+
+    'Descartar substituições de formulário para limpar a lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Exigido pelo Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     'OBSERVAÇÃO: o procedimento a seguir é exigido pelo Windows Form Designer
     'Pode ser modificado usando o Windows Form Designer.  
@@ -2088,4 +2104,178 @@ Partial Class frmenviaemails
 
 End Sub
 
+    Friend WithEvents comboservidor As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents frameemailmarketing As System.Windows.Forms.Panel
+    Friend WithEvents cmdsaijanela As System.Windows.Forms.Button
+    Friend WithEvents cmdiniciaenvio As System.Windows.Forms.Button
+    Friend WithEvents listaservidores As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader9 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader10 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader11 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader12 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader13 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader14 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader15 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader16 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader17 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader18 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader19 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader20 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents tabfuncoes As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents txtassunto As System.Windows.Forms.TextBox
+    Friend WithEvents framemensagem As System.Windows.Forms.Panel
+    Friend WithEvents txtmensagem As System.Windows.Forms.RichTextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents listaemails As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader21 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader22 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents lbltotallistageral As System.Windows.Forms.Label
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents chkignoraspam As System.Windows.Forms.CheckBox
+    Friend WithEvents chkignoraerros As System.Windows.Forms.CheckBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents chksomentenaoenviados As System.Windows.Forms.CheckBox
+    Friend WithEvents chkincluiresponsavel As System.Windows.Forms.CheckBox
+    Friend WithEvents cmnovospam As System.Windows.Forms.Button
+    Friend WithEvents chkcorpohtml As System.Windows.Forms.RadioButton
+    Friend WithEvents cmdsalvaspam As System.Windows.Forms.Button
+    Friend WithEvents chksomentetexto As System.Windows.Forms.RadioButton
+    Friend WithEvents cmdabrespam As System.Windows.Forms.Button
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents Frameimagemfinal As System.Windows.Forms.Panel
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Optalinhamentodireita1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Optalinhamentocentro1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Optalinhamentoesquerda1 As System.Windows.Forms.RadioButton
+    Friend WithEvents txtvertical1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Txthorizontal1 As System.Windows.Forms.TextBox
+    Friend WithEvents Cmdbuscar1 As System.Windows.Forms.Button
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Txtcaminhoimagemfinal As System.Windows.Forms.TextBox
+    Friend WithEvents Chkimagemfinal As System.Windows.Forms.CheckBox
+    Friend WithEvents chkimageminicio As System.Windows.Forms.CheckBox
+    Friend WithEvents Frameimageminicio As System.Windows.Forms.Panel
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Optalinhamentodireita0 As System.Windows.Forms.RadioButton
+    Friend WithEvents Optalinhamentocentro0 As System.Windows.Forms.RadioButton
+    Friend WithEvents Optalinhamentoesquerda0 As System.Windows.Forms.RadioButton
+    Friend WithEvents txtvertical0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Txthorizontal0 As System.Windows.Forms.TextBox
+    Friend WithEvents Cmdbuscar As System.Windows.Forms.Button
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Txtcaminhoimageminicio As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents frameanexararquivo As System.Windows.Forms.Panel
+    Friend WithEvents cmdremover As System.Windows.Forms.Button
+    Friend WithEvents cmdadicionar As System.Windows.Forms.Button
+    Friend WithEvents listaanexos As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents combonomelista As System.Windows.Forms.ComboBox
+    Friend WithEvents cmdincluiemailnalista As System.Windows.Forms.Button
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents cmdservidoraplicativo As System.Windows.Forms.Button
+    Friend WithEvents framegerarenviospam As System.Windows.Forms.Panel
+    Friend WithEvents lblemailcliente As System.Windows.Forms.Label
+    Friend WithEvents frameservidor As System.Windows.Forms.Panel
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents framelistaemails As System.Windows.Forms.Panel
+    Friend WithEvents cmdadicionaemail As System.Windows.Forms.Button
+    Friend WithEvents cmdremoverecusados As System.Windows.Forms.Button
+    Friend WithEvents cmdlimpaenviados As System.Windows.Forms.Button
+    Friend WithEvents cmdlimpalista As System.Windows.Forms.Button
+    Friend WithEvents cmdsalvarnovalista As System.Windows.Forms.Button
+    Friend WithEvents cmdremoveemail As System.Windows.Forms.Button
+    Friend WithEvents framedisparos As System.Windows.Forms.Panel
+    Friend WithEvents cmdutilizaservidorescadastrados As System.Windows.Forms.Button
+    Friend WithEvents cmdadquiredisparos As System.Windows.Forms.Button
+    Friend WithEvents lbltotaldisparos As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents frameenviandospam As System.Windows.Forms.Panel
+    Friend WithEvents framedisparos2 As System.Windows.Forms.Panel
+    Friend WithEvents cmdadquiredisparos2 As System.Windows.Forms.Button
+    Friend WithEvents lbltotaldisparos2 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents lbltotal As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents lblultimoenviado As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents cmdvoltanenvio As System.Windows.Forms.Button
+    Friend WithEvents barraprogresso As System.Windows.Forms.ProgressBar
+    Friend WithEvents cmdcontinuar As System.Windows.Forms.Button
+    Friend WithEvents cmdpausar As System.Windows.Forms.Button
+    Friend WithEvents frameselecaoservidor As System.Windows.Forms.Panel
+    Friend WithEvents comboservidores2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmdverdados As System.Windows.Forms.Button
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents framedadosservidor As System.Windows.Forms.Panel
+    Friend WithEvents txtemailremetente As System.Windows.Forms.TextBox
+    Friend WithEvents chkutilizaremetentesmtp As System.Windows.Forms.CheckBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lbltempoenvio As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents lblmaximo As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents txtportasmtp As System.Windows.Forms.TextBox
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents txtusuariosmtp As System.Windows.Forms.TextBox
+    Friend WithEvents txtsenhasmtp As System.Windows.Forms.TextBox
+    Friend WithEvents txtservidorsmtp As System.Windows.Forms.TextBox
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents picfundored As System.Windows.Forms.PictureBox
+    Friend WithEvents framepacotedisparos As System.Windows.Forms.Panel
+    Friend WithEvents frameavanca As System.Windows.Forms.Panel
+    Friend WithEvents cmdcancelapacote As System.Windows.Forms.Button
+    Friend WithEvents cmdadquirepacote As System.Windows.Forms.Button
+    Friend WithEvents framecodigoativacao As System.Windows.Forms.Panel
+    Friend WithEvents cmdconfirmacodigoativacao As System.Windows.Forms.Button
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents txtcodigoativacao As System.Windows.Forms.TextBox
+    Friend WithEvents framedadoscliente As System.Windows.Forms.Panel
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents txtnumerocliente As System.Windows.Forms.TextBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents txtdddcliente As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents txtemailcliente As System.Windows.Forms.TextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents txtnomecliente As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents lblcoditem0003 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents optpacote0 As System.Windows.Forms.RadioButton
+    Friend WithEvents lblvalorpacote5 As System.Windows.Forms.Label
+    Friend WithEvents optpacote5 As System.Windows.Forms.RadioButton
+    Friend WithEvents lblvalorpacote4 As System.Windows.Forms.Label
+    Friend WithEvents optpacote4 As System.Windows.Forms.RadioButton
+    Friend WithEvents lblvalorpacote3 As System.Windows.Forms.Label
+    Friend WithEvents optpacote3 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents EpError As System.Windows.Forms.ErrorProvider
 End Class

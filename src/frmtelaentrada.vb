@@ -17,7 +17,7 @@ Public Class frmtelaentrada
             arquivotempinicial = lerwebconfigs.DownloadString(arquivosUrl)
         Catch ex As Exception
             frmprincipal.statusservidor.Text = "BuscaEmails... Sem Conexão..."
-
+            lblstatus.Text = frmprincipal.statusservidor.Text
             Exit Sub
         End Try
 
