@@ -1,0 +1,27 @@
+Public Class ServidoresTests
+    <Fact>
+    Public Sub PrimeiroInicioGravaS1ECarregaSM1()
+        ConfigNova()
+        Inicia()
+
+        Assert.Equal("localhost", Crypto.Decrypt(INI.lerINI("S1", "01", App_Path() & "config.ini")))
+        Assert.Equal("smtp.empresa-exemplo.example", Telas.frmprincipal.lblservidorsmtp.Text)
+        Assert.Equal("587", Telas.frmprincipal.lblportasmtp.Text)
+        Assert.Equal("Informações Verificadas... Bom Trabalho!", Telas.frmprincipal.statusservidor.Text)
+        Assert.NotNull(New Dadosprodutos().retornadadosprodutos("0003"))
+    End Sub
+
+    <Fact>
+    Public Sub LicencaSemCompraNoBancoNaoAtivaPacote()
+        ConfigNova()
+        configuracoespadraodosistema(False)
+        GerarinformacoescomIdtransacaorealizada("TRANSACAO-INEXISTENTE", "cliente@exemplo.example", "0002", "1", "49,90", "R$")
+        pacotebuscaativado = False
+        Inicia()
+
+        Assert.False(pacotebuscaativado)
+        Assert.True(Telas.frmcadastroemails.framepaginaweb.Visible)
+        Assert.Equal("TRANSACAO-INEXISTENTE", Telas.frmcadastroemails.lblid.Text)
+        Telas.frmcadastroemails.Close()
+    End Sub
+End Class
