@@ -153,6 +153,9 @@ Public Class frmabout
         wc.DownloadFileAsync(New Uri(caminhoservidornuvem), caminhoarquivozipadodestino)
 
     End Sub
+    Private Sub cmdbaixapacoteadicional_Click(sender As Object, e As EventArgs) Handles cmdbaixapacoteadicional.Click
+        iniciabaixarpacoteadicional()
+    End Sub
     Private Sub AboutBox1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Set the title of the form.
         Dim ApplicationTitle As String

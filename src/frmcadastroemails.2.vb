@@ -64,6 +64,7 @@ Partial Public Class frmcadastroemails
             If optstatuscadastro1.Checked = True Then .SubItems.Add("1")
             If optstatuscadastro2.Checked = True Then .SubItems.Add("2")
             If optstatuscadastro3.Checked = True Then .SubItems.Add("3")
+            If optstatuscadastro4.Checked = True Then .SubItems.Add("4")
             .SubItems.Add("") 'DATA DO ENVIO
             .SubItems.Add("()") 'ASSINATURA DO FORMULÁRIO
         End With
@@ -274,6 +275,7 @@ Partial Public Class frmcadastroemails
 
         'LIMPAR LISTA DE EMAILS VERIFICADOS ANTERIORMENTE
         listaemails.Items.Clear()
+        If optopcaolista1.Checked Then carregalistaemails(nomelista, listaemails, "", True)
 
         ' A missing path only updates the status bar, and nothing is saved.
         If Not ArquivoExiste(caminhoarquivo) Then
@@ -301,7 +303,10 @@ Partial Public Class frmcadastroemails
                         If salvalistaemailsxml(nomelista, True, listaemails) Then
                             Call carregalistasgravadas(combonomelista2)
                         End If
+                    Else
+                        frmprincipal.statusservidor.Text = "Não há E-mails na Lista!"
                     End If
+                    frmaguarde.Close()
                     Exit Sub
                 End If
 
@@ -311,7 +316,8 @@ Partial Public Class frmcadastroemails
                 Else
                     codigolista = retornanovocodigoemail(nomelista, listaemails)
                 End If
-                adicionaitemnalistaemail(linha, listaemails, codigolista, "", "Importada", "", "")
+                Dim primeiroitem As ListViewItem = adicionaitemnalistaemail(linha, listaemails, codigolista, "", "Importada", "", "")
+                If Not IsNothing(primeiroitem) Then listaemails.Items.Add(primeiroitem)
             End If
 
             ' Reading stops at the end of the file and also at the first blank line, because an
@@ -328,7 +334,8 @@ Partial Public Class frmcadastroemails
                     Else
                         codigolista = retornanovocodigoemail(nomelista, listaemails)
                     End If
-                    adicionaitemnalistaemail(linha, listaemails, codigolista, "", "Importada", "", "")
+                    novocliente = adicionaitemnalistaemail(linha, listaemails, codigolista, "", "Importada", "", "")
+                    If Not IsNothing(novocliente) Then listaemails.Items.Add(novocliente)
                 End If
 
             End While
@@ -343,6 +350,7 @@ Partial Public Class frmcadastroemails
                 If salvalistaemailsxml(nomelista, True, listaemails) Then
                     Call carregalistasgravadas(combonomelista2)
                 End If
+                frmaguarde.Close()
             End If
 
         End If
@@ -397,7 +405,8 @@ Partial Public Class frmcadastroemails
                     nomeemail = UCase(Mid(nomeemail, 1, 1)) + Mid(nomeemail, 2, nomeemail.Length - 1)
                     email = LCase(email)
                     'ENVIA PARA A LISTA
-                    adicionaitemnalistaemail(email, listaemails, numerocodigo, nomeemail, "Importada", "", "")
+                    Dim novoitem As ListViewItem = adicionaitemnalistaemail(email, listaemails, numerocodigo, nomeemail, "Importada", "", "")
+                    If Not IsNothing(novoitem) Then listaemailsdoarquivo.Items.Add(novoitem)
                     numerocodigo = numerocodigo + 1
                 End If
             End If

@@ -34,7 +34,7 @@ Partial Public Class frmcadastroemails
                         If listaemails3.Items.Count = 0 Then
                             Dim seguimentoescolhido As String = INI.retornaopcaotextopadrao("Palavras")
                             comboseguimento.Text = seguimentoescolhido
-                            combonomelista3.Text = INI.retornaopcaopadrao("NomeLista")
+                            combonomelista3.Text = INI.retornaopcaotextopadrao("NomeLista")
                             If veriticadisponibilidadedeemails(330) = False Then
                                 MsgBox("Infelizmente não há quantidade suficiente de e-mails cadastrados com os seguimentos escolhidos!" & vbCr & "Tente Mais Tarde!" & vbCr & "Busca Escolhida: " & comboseguimento.Text, MsgBoxStyle.Information, nomeaplicativo)
                                 Exit Sub
@@ -298,6 +298,16 @@ Partial Public Class frmcadastroemails
             Else
                 frmprincipal.statusservidor.Text = "Erro ao excluír Email! (" & lblcodigo.Text & " - " & txtemail.Text & ")"
             End If
+        End If
+    End Sub
+
+    Private Sub cmdexcluirlista_Click(sender As Object, e As EventArgs) Handles cmdexcluirlista.Click
+        Dim caminholista As String = retornacaminhopadrao() & "" & combonomelista.Text
+        If MsgBox("Deseja realmente excluir a lista abaixo ?" & vbCr & combonomelista.Text, vbYesNo + MsgBoxStyle.Information, nomeaplicativo) = MsgBoxResult.Yes Then
+            If ArquivoExiste(caminholista) Then Kill(caminholista)
+            listaemails.Items.Clear()
+            carregalistasgravadas(combonomelista)
+            frmprincipal.statusservidor.Text = "Lista excluída com Sucesso!"
         End If
     End Sub
 

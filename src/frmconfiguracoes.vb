@@ -213,6 +213,18 @@ Friend Class frmconfiguracoes
 
     End Sub
 
+    Private Sub cmdadquirepacote_Click(sender As Object, e As EventArgs) Handles cmdadquirepacote.Click
+        Me.Close()
+        frmprincipal.JanelacadastroEmails()
+        frmcadastroemails.Comprapacoteemails()
+    End Sub
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Me.Close()
+        frmprincipal.criaremail()
+        frmenviaemails.Abrepacotedisparos()
+    End Sub
+
     Private Sub txtcaminhopadrao_GotFocus(sender As Object, e As EventArgs) Handles txtcaminhopadrao.GotFocus
         frmprincipal.barraprincipal.Visible = False
     End Sub

@@ -86,14 +86,13 @@ Public Class frmprincipal
         frmconfiguracoes.Show()
     End Sub
 
+    ' A tela Sobre é uma caixa de diálogo que fecha sem mostrar a barra de novo: a barra fica visível.
     Private Sub cmdatualizasistema_Click(sender As Object, e As EventArgs) Handles cmdatualizasistema.Click
-        barraprincipal.Visible = False
         frmabout.Show()
         frmabout.janelaatualizasistema()
     End Sub
 
     Private Sub cmdsobre_Click(sender As Object, e As EventArgs) Handles cmdsobre.Click
-        barraprincipal.Visible = False
         frmabout.Show()
     End Sub
 
