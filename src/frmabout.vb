@@ -112,7 +112,7 @@ Public Class frmabout
         frameabout.Visible = False
         lblversaoatual.Text = lblversao.Text
         frameatualiza.Visible = True
-        caminhoarquivozipadodestino = retornacaminhopadrao() + "instalador.exe"
+        caminhoarquivozipadodestino = retornacaminhopadrao() + "\instalador.exe"
 
         Dim consultaservidor As New Dadosparametrosservidor
         Dim versaoservidor As String = consultaservidor.retornaversaoparametros("1")

@@ -32,6 +32,8 @@ CREATE OPERATOR + (LEFTARG = text, RIGHTARG = text, FUNCTION = textcat);
 SQL
   PGPASSWORD=buscaemails psql -q -h 127.0.0.1 -U buscaemails buscaemails -f "$aqui/../src/schema.sql"
 fi
+# datas em texto no formato brasileiro (dd/MM/yyyy), como o servidor do fabricante as aceita
+su postgres -c "psql -qc \"alter database buscaemails set datestyle = 'ISO, DMY'\""
 
 if ! (exec 3<>/dev/tcp/127.0.0.1/587) 2>/dev/null; then
   setsid nohup /usr/bin/python3 -u -m aiosmtpd -n -l 127.0.0.1:587 >> /tmp/buscaemails-correio.log 2>&1 < /dev/null &
