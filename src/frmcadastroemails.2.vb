@@ -149,6 +149,7 @@ Partial Public Class frmcadastroemails
     End Sub
 
     Private Sub cmdsaibuscalista_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdsaibuscalista.Click
+        Call carregalistaemails(combonomelista.Text, listaemails, "", True) 'a busca deixou só parte da lista
         framedadosemail.Visible = True
         framelistaemails.Visible = False
     End Sub
@@ -170,6 +171,7 @@ Partial Public Class frmcadastroemails
             Dim codigoselecionado As String = listaemails.SelectedItems(0).Text
             'ENVIA PARA QUE SEJA PREENCHIDO OS DADOS DA TELA DE CADASTRO
             Call Preenchedadosemails(codigoselecionado, listaemails)
+            Call carregalistaemails(combonomelista.Text, listaemails, "", True) 'a busca deixou só parte da lista
             framedadosemail.Visible = True
             framelistaemails.Visible = False
         End If

@@ -302,9 +302,10 @@ Partial Public Class frmcadastroemails
     End Sub
 
     Private Sub cmdexcluirlista_Click(sender As Object, e As EventArgs) Handles cmdexcluirlista.Click
-        Dim caminholista As String = retornacaminhopadrao() & "" & combonomelista.Text
+        Dim caminholista As String = retornacaminhopadrao() & "\" & combonomelista.Text
+        If InStr(caminholista, ".xml", CompareMethod.Binary) = 0 Then caminholista = caminholista & ".xml"
         If MsgBox("Deseja realmente excluir a lista abaixo ?" & vbCr & combonomelista.Text, vbYesNo + MsgBoxStyle.Information, nomeaplicativo) = MsgBoxResult.Yes Then
-            If ArquivoExiste(caminholista) Then Kill(caminholista)
+            If ArquivoExiste(caminholista) Then IO.File.Delete(caminholista)
             listaemails.Items.Clear()
             carregalistasgravadas(combonomelista)
             frmprincipal.statusservidor.Text = "Lista excluída com Sucesso!"

@@ -334,9 +334,10 @@ Module funcoesgerais
     ''' lists can be shown together.
     ''' </summary>
     Public Sub carregalistaemails(ByVal nomelista As String, ByVal listabusca As Windows.Forms.ListView, ByVal partedonome As String, ByVal limpalista As Boolean)
-        ' nomelista must already carry ".xml", as the combo entries filled by
-        ' carregalistasgravadas do.
+        ' ".xml" is added when missing, as salvalistaemailsxml does, so a new list named without
+        ' it loads after its first save.
         Dim caminholista As String = retornacaminhopadrao() & "\" & nomelista
+        If InStr(caminholista, ".xml", CompareMethod.Binary) = 0 Then caminholista = caminholista & ".xml"
         If limpalista = True Then
             listabusca.Items.Clear()
         End If
