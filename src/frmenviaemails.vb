@@ -138,6 +138,18 @@ Public Class frmenviaemails
         Next
     End Sub
 
+    Private Sub listaanexos_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listaanexos.SelectedIndexChanged
+        cmdremover.Enabled = listaanexos.SelectedItems.Count > 0
+    End Sub
+
+    Private Sub chkimageminicio_CheckedChanged(sender As Object, e As EventArgs) Handles chkimageminicio.CheckedChanged
+        Frameimageminicio.Enabled = chkimageminicio.Checked
+    End Sub
+
+    Private Sub Chkimagemfinal_CheckedChanged(sender As Object, e As EventArgs) Handles Chkimagemfinal.CheckedChanged
+        Frameimagemfinal.Enabled = Chkimagemfinal.Checked
+    End Sub
+
     Private Sub Buscaimagem(caminho As TextBox)
         Dim abrir As New OpenFileDialog With {.Title = "Selecione a Imagem", .Filter = "Imagens (*.png;*.jpg;*.gif)|*.png;*.jpg;*.gif|Todos os Arquivos (*.*)|*.*"}
         If abrir.ShowDialog() = DialogResult.OK Then caminho.Text = abrir.FileName
