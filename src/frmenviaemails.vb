@@ -275,7 +275,7 @@ Public Class frmenviaemails
                 If Not chkignoraerros.Checked Then Exit For
             End If
             Carregadisparoscliente()
-            If Not IsNothing(servidor) And Val(servidor.SubItems(6).Text) > 0 Then
+            If Not IsNothing(servidor) AndAlso Val(servidor.SubItems(6).Text) > 0 Then
                 Dim espera As DateTime = Now.AddSeconds(Val(servidor.SubItems(6).Text))
                 While Now < espera And Not interrompido
                     DoEvents()
