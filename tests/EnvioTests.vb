@@ -139,7 +139,38 @@ Public Class EnvioTests
             Assert.Contains(assunto.Replace(" ", "=20"), recebida.Replace(" ", "=20"))
             Assert.Contains("content-id: <logopng>", recebida.ToLower())
         Next
+        f.cmdverdados.PerformClick()
+        Assert.True(f.framedadosservidor.Visible)
+        Assert.Equal("smtp.empresa-exemplo.example", f.txtservidorsmtp.Text)
         f.cmdvoltanenvio.PerformClick()
         Assert.True(f.framegerarenviospam.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub EnvioPausaEContinua()
+        GravaLista("Pausa", Unico("a") & "@dest.example", Unico("b") & "@dest.example")
+        GravaServidor("Local")
+        Telas.frmprincipal.cmdenviaemails.PerformClick()
+        Dim f = Telas.frmenviaemails
+        f.combonomelista.Text = "Pausa.xml"
+        f.cmdincluiemailnalista.PerformClick()
+        f.cmdutilizaservidorescadastrados.PerformClick()
+        Dim enviadosnapausa As String = ""
+        Dim relogio As New Timer With {.Interval = 300}
+        AddHandler relogio.Tick, Sub()
+                                     If f.cmdpausar.Visible Then
+                                         f.cmdpausar.PerformClick()
+                                         relogio.Interval = 2500
+                                     Else
+                                         relogio.Stop()
+                                         enviadosnapausa = f.lbltotal.Text
+                                         f.cmdcontinuar.PerformClick()
+                                     End If
+                                 End Sub
+        relogio.Start()
+        f.cmdiniciaenvio.PerformClick()
+        Assert.Equal("1", enviadosnapausa)
+        Assert.Equal("2", f.lbltotal.Text)
+        Assert.Equal("1,1", StatusGravados("Pausa.xml"))
     End Sub
 End Class
