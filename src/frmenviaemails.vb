@@ -48,8 +48,15 @@ Public Class frmenviaemails
 
     Private Sub cmdincluiemailnalista_Click(sender As Object, e As EventArgs) Handles cmdincluiemailnalista.Click
         Carregaemailsdalista()
-        framelistaemails.Visible = True
         tabfuncoes.SelectedTab = TabPage3
+    End Sub
+
+    ''' <summary>
+    ''' As ferramentas da lista ocupam o lugar dos botões de envio enquanto a aba da lista está aberta.
+    ''' </summary>
+    Private Sub tabfuncoes_SelectedIndexChanged(sender As Object, e As EventArgs) Handles tabfuncoes.SelectedIndexChanged
+        framelistaemails.Visible = (tabfuncoes.SelectedTab Is TabPage3)
+        frameemailmarketing.Visible = Not framelistaemails.Visible
     End Sub
 
     Private Sub cmdadicionaemail_Click(sender As Object, e As EventArgs) Handles cmdadicionaemail.Click

@@ -16,6 +16,7 @@ Public Class DisparosTests
         f.combonomelista.Text = "Vazia"
         f.listaemails.Items.Add(adicionaitemnalistaemail(Unico("x") & "@dest.example", f.listaemails, 1, "", "", "", ""))
         Responde(DialogResult.OK)
+        f.tabfuncoes.SelectedTab = f.TabPage1
         f.cmdiniciaenvio.PerformClick()
         Assert.False(f.frameenviandospam.Visible)
 
@@ -55,6 +56,7 @@ Public Class DisparosTests
         f.txtassunto.Text = assunto
         f.cmdutilizaservidorescadastrados.PerformClick()
         f.cmdservidoraplicativo.PerformClick()
+        f.tabfuncoes.SelectedTab = f.TabPage1
         f.cmdiniciaenvio.PerformClick()
         Assert.Equal("1", f.lbltotal.Text)
         Assert.Equal("19", New Dadosdisparos().retornatotaldisparos(email))

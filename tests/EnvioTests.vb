@@ -128,6 +128,7 @@ Public Class EnvioTests
         f.Cmdbuscar.PerformClick()
         Assert.Equal(imagem, f.Txtcaminhoimageminicio.Text)
         f.cmdutilizaservidorescadastrados.PerformClick()
+        f.tabfuncoes.SelectedTab = f.TabPage1
         f.cmdiniciaenvio.PerformClick()
 
         Assert.True(f.frameenviandospam.Visible)
@@ -168,6 +169,7 @@ Public Class EnvioTests
                                      End If
                                  End Sub
         relogio.Start()
+        f.tabfuncoes.SelectedTab = f.TabPage1
         f.cmdiniciaenvio.PerformClick()
         Assert.Equal("1", enviadosnapausa)
         Assert.Equal("2", f.lbltotal.Text)
