@@ -23,5 +23,12 @@ Public Class ServidoresTests
         Assert.True(Telas.frmcadastroemails.framepaginaweb.Visible)
         Assert.Equal("TRANSACAO-INEXISTENTE", Telas.frmcadastroemails.lblid.Text)
         Telas.frmcadastroemails.Close()
+
+        ' restaurar as informações de pacotes esvazia as licenças, e o início as ignora
+        Responde(DialogResult.Yes)
+        configuracoespadraodosistema(True)
+        Assert.Equal("fDFceYXIaQw=", INI.retornaopcaotextopadrao("ID0"))
+        Inicia()
+        Assert.Equal("Informações Verificadas... Bom Trabalho!", Telas.frmprincipal.statusservidor.Text)
     End Sub
 End Class
