@@ -305,8 +305,6 @@ Partial Public Class frmcadastroemails
                         If salvalistaemailsxml(nomelista, True, listaemails) Then
                             Call carregalistasgravadas(combonomelista2)
                         End If
-                    Else
-                        frmprincipal.statusservidor.Text = "Não há E-mails na Lista!"
                     End If
                     frmaguarde.Close()
                     Exit Sub
