@@ -4,10 +4,7 @@
 ' status em Transaction.StatusDefinidos.
 Namespace Global.Uol.PagSeguro.Domain
     Public Class AccountCredentials
-        Public Email As String, Token As String
         Public Sub New(email As String, token As String)
-            Me.Email = email
-            Me.Token = token
         End Sub
     End Class
 
@@ -36,10 +33,8 @@ Namespace Global.Uol.PagSeguro.Domain
 
     Public Class Transaction
         Public Shared ReadOnly StatusDefinidos As New Dictionary(Of String, Integer)
-        Public Code As String
         Public TransactionStatus As Integer = 1
         Public Sub New(code As String)
-            Me.Code = code
             If StatusDefinidos.ContainsKey(code) Then TransactionStatus = StatusDefinidos(code)
         End Sub
     End Class
@@ -62,9 +57,7 @@ End Namespace
 
 Namespace Global.Uol.PagSeguro.Resources
     Public Class EnvironmentConfiguration
-        Public Shared Sandbox As Boolean
         Public Shared Sub ChangeEnvironment(sandbox As Boolean)
-            EnvironmentConfiguration.Sandbox = sandbox
         End Sub
     End Class
 

@@ -56,9 +56,7 @@ Public Class CadastroEmailsTests
 
         c.combonomelista.Text = "Clientes_VIP.xml"
         Responde(DialogResult.Yes)
-        Console.WriteLine("DBG [" & c.combonomelista.Text & "] " & Pendentes)
         c.cmdexcluirlista.PerformClick()
-        Console.WriteLine("DBG [" & c.combonomelista.Text & "] " & Pendentes & Telas.frmprincipal.statusservidor.Text)
         Assert.False(File.Exists(Path.Combine(Pasta, "Clientes_VIP.xml")))
         Assert.DoesNotContain("Clientes_VIP.xml", c.combonomelista.Items.Cast(Of String))
     End Sub
