@@ -232,7 +232,7 @@ Public Class frmabout
 
         Dim strnota As String
         Dim strlinha As String = "-------------------------------------------------------------------------"
-        Dim caminhorelatoriosolicitoes As String = retornacaminhopadrao() + "solicitacoes" + Format(Now, "dd_MM_yyyy_HH_mm_ss") + ".rtf"
+        Dim caminhorelatoriosolicitoes As String = retornacaminhopadrao() + "\solicitacoes" + Format(Now, "dd_MM_yyyy_HH_mm_ss") + ".rtf"
 
         Dim retornadadossolicitacoes As New Dadossolicitacoes
 
@@ -347,7 +347,7 @@ Public Class frmabout
         End If
         Dim strnota As String
         Dim strlinha As String = "-------------------------------------------------------------------------"
-        Dim caminhorelatoriosolicitoes As String = retornacaminhopadrao() + "solicitacoes" + Format(Now, "dd_MM_yyyy_HH_mm_ss") + ".rtf"
+        Dim caminhorelatoriosolicitoes As String = retornacaminhopadrao() + "\solicitacoes" + Format(Now, "dd_MM_yyyy_HH_mm_ss") + ".rtf"
         Dim retornadadossolicitacoes As New Dadossolicitacoes
 
         strnota = ""

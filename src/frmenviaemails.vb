@@ -25,6 +25,7 @@ Public Class frmenviaemails
         chksomentenaoenviados.Checked = retornaopcaopadrao("07")
         chkignoraspam.Checked = retornaopcaopadrao("08")
         chkincluiresponsavel.Checked = retornaopcaopadrao("09")
+        cmdservidoraplicativo_Click(Nothing, Nothing)
         Carregadisparoscliente()
     End Sub
 

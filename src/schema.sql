@@ -13,3 +13,5 @@ INSERT INTO produtos VALUES
  (3, localtimestamp, '0003', 'Pacote com 1000 (Mil) Disparos', 19.90, 'S', ''),
  (4, localtimestamp, '0004', 'Pacote com 5000 (Cinco Mil) Disparos', 89.90, 'S', ''),
  (5, localtimestamp, '0005', 'Pacote com 10.000 (Dez Mil) Disparos', 159.90, 'S', '');
+
+INSERT INTO parametros VALUES ('1', '1.2.1.0', 'http://www.empresa-exemplo.example/instalador.exe');

@@ -54,8 +54,6 @@ Public Class DisparosTests
 
         Dim assunto As String = Unico("Aplicativo ")
         f.txtassunto.Text = assunto
-        f.cmdutilizaservidorescadastrados.PerformClick()
-        f.cmdservidoraplicativo.PerformClick()
         f.tabfuncoes.SelectedTab = f.TabPage1
         f.cmdiniciaenvio.PerformClick()
         Assert.Equal("1", f.lbltotal.Text)

@@ -164,21 +164,56 @@ Public Class PrincipalTests
 
     <Fact>
     Public Sub AtualizacaoMostraVersaoDoServidorEBaixaOArquivo()
+        Dim a = Telas.frmabout
+        Telas.frmprincipal.cmdatualizasistema.PerformClick()
+        Assert.Equal("1.2.1.0", a.lblversaoservidor.Text)
+        Assert.Equal("1.2.1.0", a.lblversaoatual.Text)
+        Responde(DialogResult.OK)
+        a.cmdatualiza.PerformClick()
+        Assert.True(a.cmdatualiza.Enabled)
+        Assert.True(Telas.frmprincipal.Visible)
+        a.Close()
+
         Dim origem As String = Path.Combine(Pasta, "novaversao.bin")
         File.WriteAllText(origem, "instalador")
         Dim parametros As New Dadosparametrosservidor
-        If Not parametros.Atualizarparametros("1", "9.9.9", New Uri(origem).AbsoluteUri) OrElse parametros.retornaversaoparametros("1") = "" Then
-            parametros.Gravarparametros("1", "9.9.9", New Uri(origem).AbsoluteUri)
-        End If
+        Dim link As String = parametros.retornalinkupdateparametros("1")
+        Assert.True(parametros.Atualizarparametros("1", "9.9.9", New Uri(origem).AbsoluteUri))
+        Try
+            Telas.frmprincipal.cmdatualizasistema.PerformClick()
+            a = Telas.frmabout
+            Assert.Equal("9.9.9", a.lblversaoservidor.Text)
+            Responde(DialogResult.OK, DialogResult.Cancel)
+            a.cmdatualiza.PerformClick()
+            Dim destino As String = Path.Combine(Pasta, "instalador.exe")
+            Assert.True(Espera(Function() File.Exists(destino) AndAlso Pendentes = 0))
+            Assert.Equal("instalador", File.ReadAllText(destino))
+        Finally
+            parametros.Atualizarparametros("1", "1.2.1.0", link)
+        End Try
+    End Sub
 
-        Telas.frmprincipal.cmdatualizasistema.PerformClick()
+    ' O relatório é gravado e depois aberto pelo programa associado ao .rtf, o que o Mono recusa aqui.
+    Private Sub AbreRelatorio(botao As Button)
+        Try
+            botao.PerformClick()
+        Catch ex As ComponentModel.Win32Exception
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AdministradorGravaRelatoriosNaPastaDeDados()
+        GravaEmailsNoServidor("adm", 1)
+        Telas.frmprincipal.lblid.Text = "ID-DO-ADMINISTRADOR"
+        Telas.frmprincipal.cmdsobre.PerformClick()
         Dim a = Telas.frmabout
-        Assert.Equal("9.9.9", a.lblversaoservidor.Text)
-        Responde(DialogResult.OK, DialogResult.Cancel)
-        a.cmdatualiza.PerformClick()
-        Dim destino As String = Path.Combine(Pasta, "instalador.exe")
-        Assert.True(Espera(Function() File.Exists(destino) AndAlso Pendentes = 0))
-        Assert.Equal("instalador", File.ReadAllText(destino))
+        AbreRelatorio(a.cmdrelatoriosolicitacoes)
+        Assert.Single(Directory.GetFiles(Pasta, "solicitacoes*.rtf"))
+        Assert.True(a.framecomandos.Visible)
+        Responde("@servidor.example")
+        AbreRelatorio(a.Button1)
+        Dim ultimo As String = Directory.GetFiles(Pasta, "solicitacoes*.rtf").Max()
+        Assert.Contains("LISTA DE EMAILS ENCONTRADOS", File.ReadAllText(ultimo))
     End Sub
 
     <Fact>
