@@ -74,6 +74,7 @@ Public Class Dadoscompras
             objConexao.Close()
             Return True
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Atualizar compra.."
             Return False
         End Try
@@ -99,13 +100,14 @@ Public Class Dadoscompras
             objConexao.Close()
             Return tabela
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Consultar Parâmetros..."
             Return Nothing
         End Try
     End Function
 
     ''' <summary>
-    ''' Has no Try block, so a failed delete propagates to the caller instead of reaching the status
+    ''' Has no Catch, so a failed delete propagates to the caller instead of reaching the status
     ''' label.
     ''' </summary>
     Public Sub Excluircompra(ByVal codigo As Integer)
@@ -115,8 +117,11 @@ Public Class Dadoscompras
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@codigo", codigo)
         objConexao.Open()
-        objCommand.ExecuteNonQuery()
-        objConexao.Close()
+        Try
+            objCommand.ExecuteNonQuery()
+        Finally
+            objConexao.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -173,10 +178,13 @@ Public Class Dadoscompras
         objCommand.Parameters.AddWithValue("@id", id)
         objCommand.Parameters.AddWithValue("@email", email)
         objConexao.Open()
-        dr = New SqlDataAdapter(objCommand)
-        dr.Fill(ds)
-        tabela = ds.Tables(0)
-        objConexao.Close()
+        Try
+            dr = New SqlDataAdapter(objCommand)
+            dr.Fill(ds)
+            tabela = ds.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
         If tabela.Rows.Count = 0 Then
             Return CDate("")
         Else
@@ -201,10 +209,13 @@ Public Class Dadoscompras
         objCommand.CommandText = strInstrucao
         objCommand.Connection = objConexao
         objConexao.Open()
-        dr = New SqlDataAdapter(objCommand)
-        dr.Fill(ds)
-        tabela = ds.Tables(0)
-        objConexao.Close()
+        Try
+            dr = New SqlDataAdapter(objCommand)
+            dr.Fill(ds)
+            tabela = ds.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
         For Each registro As DataRow In tabela.Rows
             codcompra = registro(0).ToString
         Next
@@ -250,6 +261,7 @@ Public Class Dadoscompras
                 Return dataservidor.AddMinutes(ajuste)
             End If
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Não foi Possível Recuperar Horário do Servidor... Verifique sua Conexão...  "
             Return CDate("")
         End Try
@@ -281,6 +293,7 @@ Public Class Dadoscompras
             objConexao.Close()
             Return True
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Gravar compra..."
             Return False
         End Try
@@ -312,6 +325,7 @@ Public Class Dadoscompras
                 Return True
             End If
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Verificar Codigo compra..."
             Return False
         End Try
@@ -319,8 +333,8 @@ Public Class Dadoscompras
 
     ''' <summary>
     ''' Reads memo02 of the row with this codigo and returns it through Crypto.Decrypt, taking the
-    ''' last row read if several match. When no row matches, the empty string is returned without
-    ''' decrypting.
+    ''' last row read if several match. When no row matches, or the table has no memo02, the empty
+    ''' string is returned without decrypting.
     ''' </summary>
     Public Function retornamemo02compras(ByVal codigocompra As String) As String
         Dim tabela As New DataTable
@@ -334,11 +348,14 @@ Public Class Dadoscompras
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@codigo", codigocompra)
         objConexao.Open()
-        dr = New SqlDataAdapter(objCommand)
-        dr.Fill(ds)
-        tabela = ds.Tables(0)
-        objConexao.Close()
-        If tabela.Rows.Count = 0 Then
+        Try
+            dr = New SqlDataAdapter(objCommand)
+            dr.Fill(ds)
+            tabela = ds.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
+        If tabela.Rows.Count = 0 OrElse Not tabela.Columns.Contains("memo02") Then
             Return ""
         Else
             For Each registro As DataRow In tabela.Rows
@@ -367,10 +384,13 @@ Public Class Dadoscompras
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@codigo", codigocompra)
         objConexao.Open()
-        dr = New SqlDataAdapter(objCommand)
-        dr.Fill(ds)
-        tabela = ds.Tables(0)
-        objConexao.Close()
+        Try
+            dr = New SqlDataAdapter(objCommand)
+            dr.Fill(ds)
+            tabela = ds.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
         If tabela.Rows.Count = 0 Then
             Return ""
         Else
@@ -400,10 +420,13 @@ Public Class Dadoscompras
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@email", emailcompra.Trim)
         objConexao.Open()
-        dr = New SqlDataAdapter(objCommand)
-        dr.Fill(ds)
-        tabela = ds.Tables(0)
-        objConexao.Close()
+        Try
+            dr = New SqlDataAdapter(objCommand)
+            dr.Fill(ds)
+            tabela = ds.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
         If tabela.Rows.Count = 0 Then
             Return ""
         Else
@@ -457,6 +480,7 @@ Public Class Dadoscompras
             Next
             Return False
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Verificar registro de email no Servidor..."
             Return False
         End Try
@@ -488,6 +512,7 @@ Public Class Dadoscompras
                 Return True
             End If
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Verificar ID da Compra... " & codigoid
             Return False
         End Try
@@ -509,10 +534,13 @@ Public Class Dadoscompras
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@id", id)
         objConexao.Open()
-        dr = New SqlDataAdapter(objCommand)
-        dr.Fill(ds)
-        tabela = ds.Tables(0)
-        objConexao.Close()
+        Try
+            dr = New SqlDataAdapter(objCommand)
+            dr.Fill(ds)
+            tabela = ds.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
         If tabela.Rows.Count = 0 Then
             Return ""
         Else

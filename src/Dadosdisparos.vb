@@ -54,6 +54,7 @@ Public Class Dadosdisparos
 
             Return True
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Atualizar disparo.."
             Return False
         End Try
@@ -82,12 +83,13 @@ Public Class Dadosdisparos
             objConexao.Close()
             Return dtConsulta
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Consultar Disparos..."
             Return Nothing
         End Try
     End Function
     ''' <summary>
-    ''' Has no Try block. A database error reaches the caller as an exception, and the status bar is
+    ''' Has no Catch. A database error reaches the caller as an exception, and the status bar is
     ''' not touched. Deleting a codigo that does not exist raises no error.
     ''' </summary>
     Public Sub Excluirdisparo(codigo As Integer)
@@ -97,8 +99,11 @@ Public Class Dadosdisparos
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@codigo", codigo)
         objConexao.Open()
-        objCommand.ExecuteNonQuery()
-        objConexao.Close()
+        Try
+            objCommand.ExecuteNonQuery()
+        Finally
+            objConexao.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Builds a complete record for a new address. It takes the next codigo from
@@ -131,13 +136,16 @@ Public Class Dadosdisparos
         objCommand.Parameters.AddWithValue("@id", If(id, String.Empty))
         objCommand.Parameters.AddWithValue("@email", If(email, String.Empty))
         objConexao.Open()
-        Dim da As New SqlDataAdapter(objCommand)
-        da.Fill(dsConsulta)
-        dtConsulta = dsConsulta.Tables(0)
-        objConexao.Close()
+        Try
+            Dim da As New SqlDataAdapter(objCommand)
+            da.Fill(dsConsulta)
+            dtConsulta = dsConsulta.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
 
         If dtConsulta.Rows.Count = 0 Then
-            Return ""
+            Return Nothing
         Else
             For Each linhadtConsulta As DataRow In dtConsulta.Rows
                 Return linhadtConsulta("datacadastro").ToString
@@ -160,10 +168,13 @@ Public Class Dadosdisparos
         objCommand.CommandText = strInstrucao
         objCommand.Connection = objConexao
         objConexao.Open()
-        Dim da As New SqlDataAdapter(objCommand)
-        da.Fill(dsConsulta)
-        dtConsulta = dsConsulta.Tables(0)
-        objConexao.Close()
+        Try
+            Dim da As New SqlDataAdapter(objCommand)
+            da.Fill(dsConsulta)
+            dtConsulta = dsConsulta.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
 
         ' MAX without GROUP BY always yields exactly one row, so this loop reads a single value.
         For Each linhadtConsulta As DataRow In dtConsulta.Rows
@@ -206,6 +217,7 @@ Public Class Dadosdisparos
 
             Return True
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Gravar disparo..."
             Return False
         End Try
@@ -243,6 +255,7 @@ Public Class Dadosdisparos
                 Return True
             End If
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Verificar Codigo disparo..."
             Return False
         End Try
@@ -261,10 +274,13 @@ Public Class Dadosdisparos
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@codigo", If(codigodisparo, String.Empty))
         objConexao.Open()
-        Dim da As New SqlDataAdapter(objCommand)
-        da.Fill(dsConsulta)
-        dtConsulta = dsConsulta.Tables(0)
-        objConexao.Close()
+        Try
+            Dim da As New SqlDataAdapter(objCommand)
+            da.Fill(dsConsulta)
+            dtConsulta = dsConsulta.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
 
         If dtConsulta.Rows.Count = 0 Then
             Return ""
@@ -296,10 +312,13 @@ Public Class Dadosdisparos
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@email", emaildisparo.Trim)
         objConexao.Open()
-        Dim da As New SqlDataAdapter(objCommand)
-        da.Fill(dsConsulta)
-        dtConsulta = dsConsulta.Tables(0)
-        objConexao.Close()
+        Try
+            Dim da As New SqlDataAdapter(objCommand)
+            da.Fill(dsConsulta)
+            dtConsulta = dsConsulta.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
 
         If dtConsulta.Rows.Count = 0 Then
             Return ""
@@ -347,6 +366,7 @@ Public Class Dadosdisparos
                 Return True
             End If
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Verificar ID da disparo... " & codigoid
             Return False
         End Try
@@ -365,10 +385,13 @@ Public Class Dadosdisparos
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@id", If(id, String.Empty))
         objConexao.Open()
-        Dim da As New SqlDataAdapter(objCommand)
-        da.Fill(dsConsulta)
-        dtConsulta = dsConsulta.Tables(0)
-        objConexao.Close()
+        Try
+            Dim da As New SqlDataAdapter(objCommand)
+            da.Fill(dsConsulta)
+            dtConsulta = dsConsulta.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
 
         If dtConsulta.Rows.Count = 0 Then
             Return ""
@@ -398,10 +421,13 @@ Public Class Dadosdisparos
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@email", If(email, String.Empty))
         objConexao.Open()
-        Dim da As New SqlDataAdapter(objCommand)
-        da.Fill(dsConsulta)
-        dtConsulta = dsConsulta.Tables(0)
-        objConexao.Close()
+        Try
+            Dim da As New SqlDataAdapter(objCommand)
+            da.Fill(dsConsulta)
+            dtConsulta = dsConsulta.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
         If dtConsulta.Rows.Count = 0 Then
             Return ""
         Else
@@ -427,10 +453,13 @@ Public Class Dadosdisparos
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@email", If(email, String.Empty))
         objConexao.Open()
-        Dim da As New SqlDataAdapter(objCommand)
-        da.Fill(dsConsulta)
-        dtConsulta = dsConsulta.Tables(0)
-        objConexao.Close()
+        Try
+            Dim da As New SqlDataAdapter(objCommand)
+            da.Fill(dsConsulta)
+            dtConsulta = dsConsulta.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
 
         If dtConsulta.Rows.Count = 0 Then
             Return False
@@ -466,6 +495,7 @@ Public Class Dadosdisparos
 
             Return True
         Catch ex As Exception
+            objConexao.Close()
             ' Only failures raised during the UPDATE reach here. A match on zero rows is not a
             ' failure.
             frmprincipal.statusservidor.Text = "Erro ao Adicionar Disparos..."

@@ -71,6 +71,7 @@ Public Class Dadosparametros
             objConexao.Close()
             Return True
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Atualizar parametro.."
             Return False
         End Try
@@ -95,6 +96,7 @@ Public Class Dadosparametros
             objConexao.Close()
             Return tabela
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Consultar Parâmetros..."
             Return Nothing
         End Try
@@ -110,8 +112,11 @@ Public Class Dadosparametros
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@codigo", codigo)
         objConexao.Open()
-        objCommand.ExecuteNonQuery()
-        objConexao.Close()
+        Try
+            objCommand.ExecuteNonQuery()
+        Finally
+            objConexao.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -140,6 +145,7 @@ Public Class Dadosparametros
             objConexao.Close()
             Return True
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Gravar parametro..."
             Return False
         End Try
@@ -170,6 +176,7 @@ Public Class Dadosparametros
                 Return True
             End If
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Verificar Codigo Parametro..."
             Return False
         End Try
@@ -191,10 +198,13 @@ Public Class Dadosparametros
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@codigo", codigoparametro)
         objConexao.Open()
-        dr = New SqlDataAdapter(objCommand)
-        dr.Fill(ds)
-        tabela = ds.Tables(0)
-        objConexao.Close()
+        Try
+            dr = New SqlDataAdapter(objCommand)
+            dr.Fill(ds)
+            tabela = ds.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
         If tabela.Rows.Count = 0 Then
             Return ""
         Else
@@ -225,10 +235,13 @@ Public Class Dadosparametros
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@codigo", codigoparametro)
         objConexao.Open()
-        dr = New SqlDataAdapter(objCommand)
-        dr.Fill(ds)
-        tabela = ds.Tables(0)
-        objConexao.Close()
+        Try
+            dr = New SqlDataAdapter(objCommand)
+            dr.Fill(ds)
+            tabela = ds.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
         If tabela.Rows.Count = 0 Then
             Return ""
         Else
@@ -259,10 +272,13 @@ Public Class Dadosparametros
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@texto02", texto02parametro.Trim)
         objConexao.Open()
-        dr = New SqlDataAdapter(objCommand)
-        dr.Fill(ds)
-        tabela = ds.Tables(0)
-        objConexao.Close()
+        Try
+            dr = New SqlDataAdapter(objCommand)
+            dr.Fill(ds)
+            tabela = ds.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
         If tabela.Rows.Count = 0 Then
             Return ""
         Else

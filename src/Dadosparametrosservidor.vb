@@ -53,6 +53,7 @@ Public Class Dadosparametrosservidor
             blnRetorno = True
 
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Atualizar Parâmetros..."
             blnRetorno = False
         End Try
@@ -88,6 +89,7 @@ Public Class Dadosparametrosservidor
 
             Return dtDados
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Consultar Parâmetros..."
             Return Nothing
         End Try
@@ -118,6 +120,7 @@ Public Class Dadosparametrosservidor
 
             blnRetorno = True
         Catch ex As Exception
+            objConexao.Close()
             blnRetorno = False
         End Try
 
@@ -161,6 +164,7 @@ Public Class Dadosparametrosservidor
             blnRetorno = True
 
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Gravar Parâmetros no Servidor..."
             blnRetorno = False
         End Try
@@ -201,13 +205,14 @@ Public Class Dadosparametrosservidor
             End If
             Return True
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Verificar Código Parametro..."
             Return Nothing
         End Try
 
     End Function
     ''' <summary>
-    ''' Returns the versao of the first matching row, or an empty string when none matches. No Try
+    ''' Returns the versao of the first matching row, or an empty string when none matches. No Catch
     ''' surrounds this code, so a connection or query error reaches the caller.
     ''' </summary>
     Public Function retornaversaoparametros(ByVal codigo As String) As String
@@ -224,13 +229,16 @@ Public Class Dadosparametrosservidor
         objCommand.Parameters.AddWithValue("@codigo", codigo)
 
         objConexao.Open()
+        Try
 
-        da = New SqlDataAdapter(objCommand)
-        da.Fill(ds)
+            da = New SqlDataAdapter(objCommand)
+            da.Fill(ds)
 
-        dtDados = ds.Tables(0)
+            dtDados = ds.Tables(0)
 
-        objConexao.Close()
+        Finally
+            objConexao.Close()
+        End Try
 
         If dtDados.Rows.Count = 0 Then
             Return ""
@@ -271,13 +279,16 @@ Public Class Dadosparametrosservidor
         objCommand.Parameters.AddWithValue("@codigo", codigo)
 
         objConexao.Open()
+        Try
 
-        da = New SqlDataAdapter(objCommand)
-        da.Fill(ds)
+            da = New SqlDataAdapter(objCommand)
+            da.Fill(ds)
 
-        dtDados = ds.Tables(0)
+            dtDados = ds.Tables(0)
 
-        objConexao.Close()
+        Finally
+            objConexao.Close()
+        End Try
 
         If dtDados.Rows.Count = 0 Then
             Return ""

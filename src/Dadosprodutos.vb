@@ -36,6 +36,7 @@ Public Class Dadosprodutos
             strInstrucao = "UPDATE produtos SET datacadastro = @datacadastro , codigoitem = @codigoitem, descricaoitem = @descricaoitem , valoritem = @valoritem,   ativo = @ativo, obs = @obs  Where codigo = @codigo"
             objCommand.CommandText = strInstrucao
             objCommand.Connection = objConexao
+            objCommand.Parameters.Clear()
             objCommand.Parameters.AddWithValue("@codigo", produtos.codigo)
             objCommand.Parameters.AddWithValue("@datacadastro", produtos.datacadastro)
             objCommand.Parameters.AddWithValue("@codigoitem", produtos.codigoitem)
@@ -48,6 +49,7 @@ Public Class Dadosprodutos
             objConexao.Close()
             Return True
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Atualizar produto.."
             Return False
         End Try
@@ -72,22 +74,27 @@ Public Class Dadosprodutos
             objConexao.Close()
             Consultarprodutos = dtb06
         Catch ex As Exception
+            objConexao.Close()
             Consultarprodutos = Nothing
             frmprincipal.statusservidor.Text = "Erro ao Consultar Parâmetros..."
         End Try
     End Function
 
     ''' <summary>
-    ''' Has no Try, so connection or SQL errors go to the caller.
+    ''' Has no Catch, so connection or SQL errors go to the caller.
     ''' </summary>
     Public Sub Excluirproduto(ByVal codigo As Integer)
         strInstrucao = "DELETE FROM produtos WHERE codigo = @codigo"
         objCommand.CommandText = strInstrucao
         objCommand.Connection = objConexao
+        objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@codigo", codigo)
         objConexao.Open()
-        objCommand.ExecuteNonQuery()
-        objConexao.Close()
+        Try
+            objCommand.ExecuteNonQuery()
+        Finally
+            objConexao.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -108,7 +115,7 @@ Public Class Dadosprodutos
         Catch ex As Exception
             'ignorar o erro
         End Try
-        If Not IsDate(pData) Then pData = Now()
+        If pData = Nothing Then pData = Now()
 
         Dim produtos As New produtosObj
         produtos.codigo = intNovocodigo
@@ -134,11 +141,14 @@ Public Class Dadosprodutos
         objCommand.CommandText = strInstrucao
         objCommand.Connection = objConexao
         objConexao.Open()
-        Dim xDataadapter As SqlDataAdapter
-        xDataadapter = New SqlDataAdapter(objCommand)
-        xDataadapter.Fill(dataSet)
-        dtb09 = dataSet.Tables(0)
-        objConexao.Close()
+        Try
+            Dim xDataadapter As SqlDataAdapter
+            xDataadapter = New SqlDataAdapter(objCommand)
+            xDataadapter.Fill(dataSet)
+            dtb09 = dataSet.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
         ' MAX returns exactly one row, so this loop reads a single value.
         For Each rowx As DataRow In dtb09.Rows
             strUltimocodigogerado = rowx(0).ToString
@@ -184,32 +194,36 @@ Public Class Dadosprodutos
                 BuscaHoraServvaloritemor = pData.AddMinutes(ajuste)
             End If
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Não foi Possível Recuperar Horário do Servvaloritemor... Verifique sua Conexão...  "
             BuscaHoraServvaloritemor = Nothing
         End Try
     End Function
 
     ''' <summary>
-    ''' Inserts by column position, so the table's column order must match the six values: codigo,
-    ''' datacadastro, codigoitem, descricaoitem, valoritem, ativo. obs is not written by this
-    ''' statement.
+    ''' Names the seven columns it writes, codigo, datacadastro, codigoitem, descricaoitem,
+    ''' valoritem, ativo and obs, so other columns of the table, such as memo02, are left to their
+    ''' defaults.
     ''' </summary>
     Public Function Gravarproduto(ByVal produtos As produtosObj) As Boolean
         Try
-            strInstrucao = "INSERT INTO produtos VALUES(@codigo,  @datacadastro ,    @codigoitem, @descricaoitem , @valoritem, @ativo )"
+            strInstrucao = "INSERT INTO produtos (codigo, datacadastro, codigoitem, descricaoitem, valoritem, ativo, obs) VALUES(@codigo,  @datacadastro ,    @codigoitem, @descricaoitem , @valoritem, @ativo, @obs )"
             objCommand.CommandText = strInstrucao
             objCommand.Connection = objConexao
+            objCommand.Parameters.Clear()
             objCommand.Parameters.AddWithValue("@codigo", produtos.codigo)
             objCommand.Parameters.AddWithValue("@datacadastro", produtos.datacadastro)
             objCommand.Parameters.AddWithValue("@codigoitem", produtos.codigoitem)
             objCommand.Parameters.AddWithValue("@descricaoitem", produtos.descricaoitem)
             objCommand.Parameters.AddWithValue("@valoritem", produtos.valoritem)
             objCommand.Parameters.AddWithValue("@ativo", produtos.ativo)
+            objCommand.Parameters.AddWithValue("@obs", produtos.obs)
             objConexao.Open()
             objCommand.ExecuteNonQuery()
             objConexao.Close()
             Return True
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Gravar produto..."
             Return False
         End Try
@@ -244,6 +258,7 @@ Public Class Dadosprodutos
                 verificasecodigoprodutosexiste = True
             End If
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Verificar Codigo produto..."
             verificasecodigoprodutosexiste = False
         End Try
@@ -251,8 +266,8 @@ Public Class Dadosprodutos
 
     ''' <summary>
     ''' Returns the memo02 column of the product with this codigo, passed through Crypto.Decrypt.
-    ''' Returns "" without decrypting when no row matches, and has no Try, so errors go to the
-    ''' caller.
+    ''' Returns "" without decrypting when no row matches or the table has no memo02, and has no
+    ''' Catch, so errors go to the caller.
     ''' </summary>
     Public Function retornamemo02produtos(ByVal codigoproduto As String) As String
         Dim dtb05 As New DataTable()
@@ -264,12 +279,15 @@ Public Class Dadosprodutos
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@codigoproduto", If(codigoproduto, ""))
         objConexao.Open()
-        Dim daAdapter As SqlDataAdapter
-        daAdapter = New SqlDataAdapter(objCommand)
-        daAdapter.Fill(dtsDados)
-        dtb05 = dtsDados.Tables(0)
-        objConexao.Close()
-        If dtb05.Rows.Count = 0 Then
+        Try
+            Dim daAdapter As SqlDataAdapter
+            daAdapter = New SqlDataAdapter(objCommand)
+            daAdapter.Fill(dtsDados)
+            dtb05 = dtsDados.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
+        If dtb05.Rows.Count = 0 OrElse Not dtb05.Columns.Contains("memo02") Then
             Return ""
         End If
 
@@ -301,11 +319,14 @@ Public Class Dadosprodutos
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@codigoproduto", If(codigoproduto, ""))
         objConexao.Open()
-        Dim daAdapter As SqlDataAdapter
-        daAdapter = New SqlDataAdapter(objCommand)
-        daAdapter.Fill(dtsDados)
-        dtb05 = dtsDados.Tables(0)
-        objConexao.Close()
+        Try
+            Dim daAdapter As SqlDataAdapter
+            daAdapter = New SqlDataAdapter(objCommand)
+            daAdapter.Fill(dtsDados)
+            dtb05 = dtsDados.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
         If dtb05.Rows.Count = 0 Then
             Return ""
         End If
@@ -332,11 +353,14 @@ Public Class Dadosprodutos
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@descricaoitemproduto", descricaoitemproduto.Trim)
         objConexao.Open()
-        Dim daAdapter As SqlDataAdapter
-        daAdapter = New SqlDataAdapter(objCommand)
-        daAdapter.Fill(dtsDados)
-        dtb05 = dtsDados.Tables(0)
-        objConexao.Close()
+        Try
+            Dim daAdapter As SqlDataAdapter
+            daAdapter = New SqlDataAdapter(objCommand)
+            daAdapter.Fill(dtsDados)
+            dtb05 = dtsDados.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
         If dtb05.Rows.Count = 0 Then
             Return ""
         End If
@@ -388,6 +412,7 @@ Public Class Dadosprodutos
                 Exit For
             Next row
         Catch ex As Exception
+            objConexao.Close()
             retornadadosprodutos = Nothing
             frmprincipal.statusservidor.Text = "Erro ao Retornar dados de Produto..."
         End Try

@@ -56,6 +56,7 @@ Public Class Dadossolicitacoes
                            " Where codigo = @codigo"
             objCommand.CommandText = strInstrucao
             objCommand.Connection = objConexao
+            objCommand.Parameters.Clear()
             ' AddWithValue infers each SQL type from the .NET value, so codigo goes as an integer
             ' and the text fields as strings.
             objCommand.Parameters.AddWithValue("@codigo", solicitacoes.codigo)
@@ -73,6 +74,7 @@ Public Class Dadossolicitacoes
             objConexao.Close()
             Return True
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Atualizar solicitacoe.."
             Return False
         End Try
@@ -99,6 +101,7 @@ Public Class Dadossolicitacoes
             objConexao.Close()
             Return objDt
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Consultar Parâmetros..."
             Return Nothing
         End Try
@@ -143,22 +146,27 @@ Public Class Dadossolicitacoes
                 Return strcodigo
             End If
         Catch ex As Exception
+            objConexao.Close()
             Return ""
         End Try
     End Function
 
     ''' <summary>
-    ''' Deletes by codigo with no Try, so a database error reaches the caller. A codigo with no
+    ''' Deletes by codigo with no Catch, so a database error reaches the caller. A codigo with no
     ''' matching row deletes nothing and raises nothing.
     ''' </summary>
     Public Sub Excluirsolicitacoe(ByVal codigo As Integer)
         strInstrucao = "DELETE FROM solicitacoes WHERE codigo = @codigo"
         objCommand.CommandText = strInstrucao
         objCommand.Connection = objConexao
+        objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@codigo", codigo)
         objConexao.Open()
-        objCommand.ExecuteNonQuery()
-        objConexao.Close()
+        Try
+            objCommand.ExecuteNonQuery()
+        Finally
+            objConexao.Close()
+        End Try
     End Sub
 
 
@@ -180,7 +188,7 @@ Public Class Dadossolicitacoes
         Catch ex As Exception
 
         End Try
-        If Not (IsDate(datahorabanco)) Then
+        If datahorabanco = Nothing Then
             datahorabanco = Now()
         End If
         'preenchendo o objeto
@@ -210,10 +218,13 @@ Public Class Dadossolicitacoes
         objCommand.CommandText = strInstrucao
         objCommand.Connection = objConexao
         objConexao.Open()
-        Dim objAdaptador As New SqlDataAdapter(objCommand)
-        objAdaptador.Fill(objDs)
-        objDt = objDs.Tables(0)
-        objConexao.Close()
+        Try
+            Dim objAdaptador As New SqlDataAdapter(objCommand)
+            objAdaptador.Fill(objDs)
+            objDt = objDs.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
 
 
         ' An aggregate query without GROUP BY always returns exactly one row, so this loop runs
@@ -268,6 +279,7 @@ Public Class Dadossolicitacoes
                 Return datahora.AddMinutes(ajuste)
             End If
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Não foi Possível Recuperar Horário do Servemailor... Verifique sua Conexão...  "
             Return Nothing
         End Try
@@ -287,6 +299,7 @@ Public Class Dadossolicitacoes
 
             objCommand.CommandText = strInstrucao
             objCommand.Connection = objConexao
+            objCommand.Parameters.Clear()
             objCommand.Parameters.AddWithValue("@codigo", solicitacoes.codigo)
             objCommand.Parameters.AddWithValue("@datacadastro", solicitacoes.datacadastro)
             objCommand.Parameters.AddWithValue("@codigoitem", solicitacoes.codigoitem)
@@ -299,6 +312,7 @@ Public Class Dadossolicitacoes
             objConexao.Close()
             Return True
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Gravar solicitacoe..."
             Return False
         End Try
@@ -335,6 +349,7 @@ Public Class Dadossolicitacoes
 
             End If
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Verificar Codigo solicitacoe..."
             Return False
         End Try
@@ -342,8 +357,8 @@ Public Class Dadossolicitacoes
 
     ''' <summary>
     ''' Reads the memo02 column of the row with that codigo and returns it passed through
-    ''' Crypto.Decrypt. It returns an empty string when no row matches, and it has no Try, so errors
-    ''' reach the caller.
+    ''' Crypto.Decrypt. It returns an empty string when no row matches or the table has no memo02,
+    ''' and it has no Catch, so errors reach the caller.
     ''' </summary>
     Public Function retornamemo02solicitacoes(codigosolicitacoe As String) As String
         Dim objDt As New DataTable
@@ -354,14 +369,17 @@ Public Class Dadossolicitacoes
         objCommand.CommandText = strInstrucao
         objCommand.Connection = objConexao
         objConexao.Open()
-        Dim objConsulta As New SqlCommand(strInstrucao, objConexao)
-        objConsulta.Parameters.AddWithValue("@codigo", If(codigosolicitacoe, String.Empty))
-        Dim objAdaptador As New SqlDataAdapter(objConsulta)
-        objAdaptador.Fill(objDs)
-        objDt = objDs.Tables(0)
-        objConexao.Close()
+        Try
+            Dim objConsulta As New SqlCommand(strInstrucao, objConexao)
+            objConsulta.Parameters.AddWithValue("@codigo", If(codigosolicitacoe, String.Empty))
+            Dim objAdaptador As New SqlDataAdapter(objConsulta)
+            objAdaptador.Fill(objDs)
+            objDt = objDs.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
 
-        If objDt.Rows.Count = 0 Then
+        If objDt.Rows.Count = 0 OrElse Not objDt.Columns.Contains("memo02") Then
             Return ""
         Else
             ' Only the value from the last matching row is kept.
@@ -378,7 +396,7 @@ Public Class Dadossolicitacoes
     ''' <summary>
     ''' Codes that start with "I" never reach the database: "I7" returns "solicitacoe INTERNO
     ''' COD.I7" directly. Any other code returns nome from the last matching row, or an empty string
-    ''' if none matches. There is no Try here.
+    ''' if none matches. There is no Catch here.
     ''' </summary>
     Public Function retornanomesolicitacoes(codigosolicitacoe As String) As String
         Dim objDt As New DataTable
@@ -393,12 +411,15 @@ Public Class Dadossolicitacoes
         objCommand.CommandText = strInstrucao
         objCommand.Connection = objConexao
         objConexao.Open()
-        Dim objConsulta As New SqlCommand(strInstrucao, objConexao)
-        objConsulta.Parameters.AddWithValue("@codigo", If(codigosolicitacoe, String.Empty))
-        Dim objAdaptador As New SqlDataAdapter(objConsulta)
-        objAdaptador.Fill(objDs)
-        objDt = objDs.Tables(0)
-        objConexao.Close()
+        Try
+            Dim objConsulta As New SqlCommand(strInstrucao, objConexao)
+            objConsulta.Parameters.AddWithValue("@codigo", If(codigosolicitacoe, String.Empty))
+            Dim objAdaptador As New SqlDataAdapter(objConsulta)
+            objAdaptador.Fill(objDs)
+            objDt = objDs.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
 
         If objDt.Rows.Count = 0 Then
             Return ""
@@ -456,6 +477,7 @@ Public Class Dadossolicitacoes
             End If
             Return Nothing
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Retornar dados de solicitacoe..."
             Return Nothing
         End Try
@@ -499,6 +521,7 @@ Public Class Dadossolicitacoes
                 Next
             End If
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Retornar dados de solicitacoe..."
 
         End Try

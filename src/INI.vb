@@ -50,10 +50,11 @@ Module INI
         strCaminhoINI = App_Path() & "config.ini"
 
         'realiza a leitura de uma chave padrão do arquivo INI
-        strVariavel = lerINI("Geral", numerochave, strCaminhoINI)
+        strVariavel = lerINI("Geral", Format(Convert.ToInt16(numerochave), "0#"), strCaminhoINI)
 
-        ' On/off flags live in the Geral section, and an empty value gives False. Stored text such
-        ' as True or 1 converts to True; False or 0 converts to False.
+        ' On/off flags live in the Geral section under the two-digit key that gravaropcaopadrao
+        ' writes, so "7" and "07" name the same flag, and an empty value gives False. Stored text
+        ' such as True or 1 converts to True; False or 0 converts to False.
         If strVariavel = "" Then Return 0
 
         Return strVariavel
@@ -90,7 +91,7 @@ Module INI
         strVariavel = escreveINI("Geral", Format(Convert.ToInt16(numerochave), "0#"), valor, strCaminhoINI)
 
         'para a sequência, realiza a leitura dos dados gravados no INI
-        lerINI("Geral", numerochave, strCaminhoINI)
+        lerINI("Geral", Format(Convert.ToInt16(numerochave), "0#"), strCaminhoINI)
 
         If strVariavel = "" Then Return False
 
@@ -115,8 +116,8 @@ Module INI
 
         If strVariavel = "" Then Return False
 
-
-        Return True
+        ' The write's success flag was kept as the text True or False.
+        Return strVariavel
 
     End Function
 

@@ -1,9 +1,8 @@
 Imports System.Data.SqlClient
 ''' <summary>
 ''' Every method shares the single connection and command held in the fields below. Each method
-''' opens the connection, runs one statement and closes it again, so calls must run one at a time;
-''' on the paths that have no Try block, an exception leaves the connection open and reaches the
-''' caller.
+''' opens the connection, runs one statement and closes it again, also when it fails, so calls
+''' must run one at a time; on the paths that have no Catch, an exception reaches the caller.
 ''' </summary>
 Public Class Dadosemails
 #Region "Variaveis e Propriedades"
@@ -39,7 +38,7 @@ Public Class Dadosemails
     ''' <summary>
     ''' Marks every row with this address as status 2. preenchelistaemailsporbusca hides rows with
     ''' that status, so this removes the contact from the filled list without deleting it. There is
-    ''' no Try, and it returns True whenever no exception is thrown.
+    ''' no Catch, and it returns True whenever no exception is thrown.
     ''' </summary>
     Public Function alterastatusemailservidorprincipal(email As String) As Boolean
         strInstrucao = "UPDATE emails Set status = 2 WHERE email = @email"
@@ -49,8 +48,11 @@ Public Class Dadosemails
         objCommand.Parameters.AddWithValue("@email", email)
         objCommand.Parameters.AddWithValue("@status", 2)
         objConexao.Open()
-        objCommand.ExecuteNonQuery()
-        objConexao.Close()
+        Try
+            objCommand.ExecuteNonQuery()
+        Finally
+            objConexao.Close()
+        End Try
         Return True
     End Function
     ''' <summary>
@@ -69,6 +71,7 @@ Public Class Dadosemails
             objConexao.Close()
             Return True
         Catch ex As Exception
+            objConexao.Close()
             Return False
         End Try
     End Function
@@ -97,6 +100,7 @@ Public Class Dadosemails
             objConexao.Close()
             Return True
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Atualizar email.."
             Return False
         End Try
@@ -122,12 +126,13 @@ Public Class Dadosemails
             objConexao.Close()
             Return objDataTable
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Consultar Parâmetros..."
             Return Nothing
         End Try
     End Function
     ''' <summary>
-    ''' Deletes by key with no Try block, so a database error reaches the caller as an exception.
+    ''' Deletes by key with no Catch, so a database error reaches the caller as an exception.
     ''' </summary>
     Public Sub Excluiremail(codigo As Integer)
         strInstrucao = "DELETE FROM emails WHERE codigo = @codigo"
@@ -136,8 +141,11 @@ Public Class Dadosemails
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@codigo", codigo)
         objConexao.Open()
-        objCommand.ExecuteNonQuery()
-        objConexao.Close()
+        Try
+            objCommand.ExecuteNonQuery()
+        Finally
+            objConexao.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Builds a row from loose values and delegates to Gravaremail. The caller supplies the key,
@@ -174,10 +182,13 @@ Public Class Dadosemails
         objCommand.CommandText = strInstrucao
         objCommand.Connection = objConexao
         objConexao.Open()
-        Dim objDataAdapter As New SqlDataAdapter(objCommand)
-        objDataAdapter.Fill(objDataSet)
-        objDataTable = objDataSet.Tables(0)
-        objConexao.Close()
+        Try
+            Dim objDataAdapter As New SqlDataAdapter(objCommand)
+            objDataAdapter.Fill(objDataSet)
+            objDataTable = objDataSet.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
         ' MAX always returns exactly one row. On an empty table its value is DBNull, which
         ' ToString turns into "".
         If objDataTable.Rows.Count > 0 Then
@@ -217,6 +228,7 @@ Public Class Dadosemails
             If ajuste = 0 Then Return objdatetime
             Return objdatetime.AddMinutes(ajuste)
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Não foi Possível Recuperar Horário do Servresponsavelor... Verifique sua Conexão...  "
             ' Nothing in a DateTime function yields the default DateTime (midnight, 1 January of
             ' year 1), not a null. Callers can only detect the failure by comparing with that
@@ -249,6 +261,7 @@ Public Class Dadosemails
             objConexao.Close()
             Return True
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Gravar email..."
             Return False
         End Try
@@ -277,13 +290,14 @@ Public Class Dadosemails
                 Return True
             End If
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Verificar Codigo email..."
             Return False
         End Try
     End Function
     ''' <summary>
     ''' Reads the memo02 column of the matching row and returns it after passing it through
-    ''' Crypto.Decrypt. No matching row gives "".
+    ''' Crypto.Decrypt. No matching row, or a table without memo02, gives "".
     ''' </summary>
     Public Function retornamemo02emails(codigoemail As String) As String
         Dim objDataTable As New DataTable
@@ -295,11 +309,14 @@ Public Class Dadosemails
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@codigo", If(codigoemail, ""))
         objConexao.Open()
-        Dim objDataAdapter As New SqlDataAdapter(objCommand)
-        objDataAdapter.Fill(objDataSet)
-        objDataTable = objDataSet.Tables(0)
-        objConexao.Close()
-        If objDataTable.Rows.Count = 0 Then
+        Try
+            Dim objDataAdapter As New SqlDataAdapter(objCommand)
+            objDataAdapter.Fill(objDataSet)
+            objDataTable = objDataSet.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
+        If objDataTable.Rows.Count = 0 OrElse Not objDataTable.Columns.Contains("memo02") Then
             Return ""
         Else
             ' codigo is looked up by equality, but if several rows match, the value from the last
@@ -328,10 +345,13 @@ Public Class Dadosemails
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@codigo", If(codigoemail, ""))
         objConexao.Open()
-        Dim objDataAdapter As New SqlDataAdapter(objCommand)
-        objDataAdapter.Fill(objDataSet)
-        objDataTable = objDataSet.Tables(0)
-        objConexao.Close()
+        Try
+            Dim objDataAdapter As New SqlDataAdapter(objCommand)
+            objDataAdapter.Fill(objDataSet)
+            objDataTable = objDataSet.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
         If objDataTable.Rows.Count = 0 Then
             Return ""
         Else
@@ -347,7 +367,7 @@ Public Class Dadosemails
 
     ''' <summary>
     ''' Looks up the keywords stored for an address after trimming surrounding spaces. A Nothing
-    ''' argument throws on Trim, and there is no Try to catch it.
+    ''' argument throws on Trim, and there is no Catch for it.
     ''' </summary>
     Public Function retornapalavrasemail(emailemail As String) As String
         Dim objDataTable As New DataTable
@@ -359,10 +379,13 @@ Public Class Dadosemails
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@email", emailemail.Trim)
         objConexao.Open()
-        Dim objDataAdapter As New SqlDataAdapter(objCommand)
-        objDataAdapter.Fill(objDataSet)
-        objDataTable = objDataSet.Tables(0)
-        objConexao.Close()
+        Try
+            Dim objDataAdapter As New SqlDataAdapter(objCommand)
+            objDataAdapter.Fill(objDataSet)
+            objDataTable = objDataSet.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
         If objDataTable.Rows.Count = 0 Then
             Return ""
         Else
@@ -401,6 +424,7 @@ Public Class Dadosemails
                 Return True
             End If
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Verificar registro de email no Servresponsavelor..."
             Return False
         End Try
@@ -429,6 +453,7 @@ Public Class Dadosemails
                 Return True
             End If
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Verificar existencia de email..."
             Return False
         End Try
@@ -484,6 +509,7 @@ Public Class Dadosemails
                 Return True
             End If
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Carregar Lista de Buscas...Verifique sua Conexão..."
             Return False
         End Try
@@ -528,6 +554,7 @@ Public Class Dadosemails
                 Next
             End If
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Carregar Lista de Seguimentos...Verifique sua Conexão..."
         End Try
     End Sub
@@ -574,6 +601,7 @@ Public Class Dadosemails
                 Return True
             End If
         Catch ex As Exception
+            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Carregar Lista de Seguimentos...Verifique sua Conexão..."
             Return False
         End Try
@@ -593,15 +621,18 @@ Public Class Dadosemails
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@busca", If(busca, ""))
         objConexao.Open()
-        Dim objDataAdapter As New SqlDataAdapter(objCommand)
-        objDataAdapter.Fill(objDataSet)
-        objDataTable = objDataSet.Tables(0)
-        objConexao.Close()
+        Try
+            Dim objDataAdapter As New SqlDataAdapter(objCommand)
+            objDataAdapter.Fill(objDataSet)
+            objDataTable = objDataSet.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
         Return objDataTable.Rows.Count
     End Function
     ''' <summary>
     ''' Appends matching rows whose status is not 2, numbered from 1. It stops after total items
-    ''' when total is positive. There is no Try, so database errors and a Nothing search reach the
+    ''' when total is positive. There is no Catch, so database errors and a Nothing search reach the
     ''' caller.
     ''' </summary>
     Public Function preenchelistaemailsporbusca(busca As String, listaemails As ListView, total As Integer) As Boolean
@@ -623,10 +654,13 @@ Public Class Dadosemails
         objCommand.CommandText = strInstrucao
         objCommand.Connection = objConexao
         objConexao.Open()
-        Dim objDataAdapter As New SqlDataAdapter(objCommand)
-        objDataAdapter.Fill(objDataSet)
-        objDataTable = objDataSet.Tables(0)
-        objConexao.Close()
+        Try
+            Dim objDataAdapter As New SqlDataAdapter(objCommand)
+            objDataAdapter.Fill(objDataSet)
+            objDataTable = objDataSet.Tables(0)
+        Finally
+            objConexao.Close()
+        End Try
         If objDataTable.Rows.Count = 0 Then
             Return False
         Else

@@ -25,12 +25,19 @@ Public Class frmabout
         Else
             If (e.Error IsNot Nothing) Then
                 frmprincipal.statusservidor.Text = "Erro ao Baixar Pacote..."
-                cmdatualiza.Enabled = False
+                cmdatualiza.Enabled = True
+                chkgravarestauraconfiguracoes.Enabled = True
+                cmdbaixapacoteadicional.Enabled = True
+                frmprincipal.Show()
             Else
                 If frameatualiza.Visible Then
                     If MsgBox("O Pacote de Atualização foi Baixado com Sucesso!" + Chr(13) + "Avance a instalação até sua Conclusão." + Chr(13) + "O Sistema será Finalizado!", MsgBoxStyle.Information + MsgBoxStyle.OkCancel, nomeaplicativo) = MsgBoxResult.Ok Then
                         System.Diagnostics.Process.Start(caminhoarquivozipadodestino)
                         End
+                    Else
+                        cmdatualiza.Enabled = True
+                        chkgravarestauraconfiguracoes.Enabled = True
+                        frmprincipal.Show()
                     End If
                 End If
                 If framepacoteadicional.Visible Then
@@ -89,7 +96,7 @@ Public Class frmabout
         End If
         cmdatualiza.Enabled = False
         chkgravarestauraconfiguracoes.Enabled = False
-        MsgBox("Será Baixado o Pacote mais recente de instalação o Sistema." + Chr(13) + "DESATIVE SEU ANTI-VÍRUS para que o pacote seja iniciado após o Download!", MsgBoxStyle.Information, nomeaplicativo)
+        MsgBox("Será Baixado o Pacote mais recente de instalação o Sistema.", MsgBoxStyle.Information, nomeaplicativo)
 
         frmprincipal.Hide()
         Dim consultaservidor As New Dadosparametrosservidor

@@ -222,6 +222,7 @@ Partial Public Class frmcadastroemails
     Private Sub cmdgeranovalista_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdgeranovalista.Click
         Dim nomenovalista As String = InputBox("Digite o Nome da Nova Lista:", nomeaplicativo, "Nova_Lista_de_Emails")
         nomenovalista = nomenovalista.Replace(" ", "_").Trim
+        If nomenovalista = "" Then Exit Sub
         combonomelista.Items.Add(nomenovalista)
         combonomelista.Text = nomenovalista
     End Sub
@@ -260,7 +261,7 @@ Partial Public Class frmcadastroemails
             .Filter = "Arquivos Tipo Texto(*.txt)|*.txt|Arquivos CSV (*.csv)|*.csv|Todos os Arquivos (*.*)|*.*"
             .FileName = "*.*"
             .InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
-            .ShowDialog()
+            If .ShowDialog() <> DialogResult.OK Then Exit Sub
             If Len(.FileName) = 0 Then Exit Sub
         End With
 
@@ -306,6 +307,7 @@ Partial Public Class frmcadastroemails
                             Call carregalistasgravadas(combonomelista2)
                         End If
                     End If
+                    arqtexto.Close()
                     frmaguarde.Close()
                     Exit Sub
                 End If
@@ -320,15 +322,14 @@ Partial Public Class frmcadastroemails
                 If Not IsNothing(primeiroitem) Then listaemails.Items.Add(primeiroitem)
             End If
 
-            ' Reading stops at the end of the file and also at the first blank line, because an
-            ' empty string compares equal to vbNullString in Visual Basic. Lines after the first
+            ' Reading stops at the end of the file; blank lines are skipped. Lines after the first
             ' are added as read, without trimming.
-            While linha <> vbNullString
+            While Not IsNothing(linha)
 
                 Dim novocliente As New ListViewItem
                 linha = arqtexto.ReadLine
 
-                If Not IsNothing(linha) Then
+                If Not IsNothing(linha) AndAlso linha.Trim <> "" Then
                     If optopcaolista0.Checked = True Then
                         codigolista = codigolista + 1
                     Else
@@ -448,7 +449,7 @@ Partial Public Class frmcadastroemails
         If Not IsNothing(itemproduto) Then
             lblvalorpacote1.Text = itemproduto.SubItems(4).Text
             framepacote1.Enabled = True
-            If lblvalorpacote0.Text <> "Sem Conexão" Then cmdadquirepacote.Enabled = True
+            If lblvalorpacote1.Text <> "Sem Conexão" Then cmdadquirepacote.Enabled = True
             frameopcoespacotes.Enabled = True
         End If
 
@@ -531,6 +532,7 @@ Partial Public Class frmcadastroemails
                 nomeitem = optpacote0.Text
                 lblcoditem.Text = "0001"
                 lblnomeproduto.Text = optpacote0.Text
+                lblvalor.Text = lblvalorpacote0.Text
             Else
                 MsgBox("Infelizmente não há quantidade suficiente de e-mails cadastrados com os seguimentos escolhidos!" + vbCr + _
                          "Tente escolher outra busca na lista." + vbCr + _

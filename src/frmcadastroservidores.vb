@@ -154,7 +154,7 @@ Public Class frmcadastroservidores
         Dim caminhoralista As String = funcoesgerais.retornacaminhopadrao & "\servidores.xml"
         If Me.listaservidores.Items.Count = 0 Then funcoesgerais.carregalistaservidores(caminhoralista, Me.listaservidores, "")
 
-        If Me.lblcodigo.Text = "1" Then
+        If Val(Me.lblcodigo.Text) = 1 Then
             MsgBox("Primeiro Registro!", MsgBoxStyle.Information, funcoesgerais.nomeaplicativo)
             Exit Sub
         End If

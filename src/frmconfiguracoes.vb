@@ -34,7 +34,7 @@ Friend Class frmconfiguracoes
         Dim intpadrao(200) As Integer
         Dim opcaopadrao(200) As Boolean
 
-        If Not IsNumeric(txttamanholimite.Text) Then
+        If Not IsNumeric(txttamanholimite.Text) OrElse Math.Abs(CDbl(txttamanholimite.Text)) > Integer.MaxValue Then
             EPError.SetError(txttamanholimite, "Valor deve ser Númerico!")
             tabconfiguracoes.SelectedIndex = 1
             Exit Sub

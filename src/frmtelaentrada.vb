@@ -18,6 +18,8 @@ Public Class frmtelaentrada
         Catch ex As Exception
             frmprincipal.statusservidor.Text = "BuscaEmails... Sem Conexão..."
             lblstatus.Text = frmprincipal.statusservidor.Text
+            frmprincipal.Show()
+            Me.Close()
             Exit Sub
         End Try
 

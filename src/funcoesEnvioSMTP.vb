@@ -47,6 +47,7 @@ ReenviaEmailSMTP:
             Smtp_Server.Credentials = New Net.NetworkCredential(usuariosmtp, senhasmtp)
             Smtp_Server.Port = CInt(portasmtp)
             Smtp_Server.Host = servidorsmtp
+            Smtp_Server.EnableSsl = True
             e_mail = New MailMessage()
 
             ' With option 109 on and a non-empty address in 102, that address is the sender;
@@ -94,7 +95,7 @@ ReenviaEmailSMTP:
             If Not IsNothing(imagemnocorpo) Then
                 If imagemnocorpo.Trim <> "" Then
                     e_mail.IsBodyHtml = True
-                    e_mail.Body &= "<" & "html><body><img src=cid:@@IMAGE@@/><br></body></html>"
+                    e_mail.Body &= "<" & "html><body><img src=""cid:@@IMAGE@@""/><br></body></html>"
 
                     Dim contentid As String = Path.GetFileName(imagemnocorpo).Replace(".", "")
                     Dim fullpathToImage As String = imagemnocorpo
@@ -118,7 +119,11 @@ ReenviaEmailSMTP:
             Smtp_Server.Send(e_mail)
             Dim msgaviso As String
             msgaviso = destinatario & " (Destinatário)" & vbCr & "E-mail Enviado com Sucesso!"
-            Clipboard.SetDataObject(msgaviso)
+            Try
+                Clipboard.SetDataObject(msgaviso)
+            Catch ex0 As System.Exception
+                ' The mail has already gone, so a clipboard failure must not report it as unsent.
+            End Try
 
             frmprincipal.statusservidor.Text = "E-mail Enviado com Sucesso! Destinatário: " & destinatario
             If exibemsgbox Then
@@ -172,6 +177,7 @@ ReenviaEmailSMTP:
             Smtp_Server.Credentials = New Net.NetworkCredential(usuariosmtp, senhasmtp)
             Smtp_Server.Port = CInt(portasmtp)
             Smtp_Server.Host = servidorsmtp
+            Smtp_Server.EnableSsl = True
             e_mail = New MailMessage()
             e_mail.From = New MailAddress(usuariosmtp)
             e_mail.CC.Add("sac@buscaemails.example")
@@ -214,6 +220,7 @@ ReenviaEmailSMTP:
             Smtp_Server.Credentials = New Net.NetworkCredential(usuariosmtp, senhasmtp)
             Smtp_Server.Port = CInt(portasmtp)
             Smtp_Server.Host = servidorsmtp
+            Smtp_Server.EnableSsl = True
             e_mail = New MailMessage()
             ' The caller's emailrementente is the sender only when utilizaremetente is set and the
             ' address is not empty; otherwise the SMTP user is.
@@ -254,7 +261,7 @@ ReenviaEmailSMTP:
             If Not IsNothing(imagemnocorpo) Then
                 If imagemnocorpo.Trim <> "" Then
                     e_mail.IsBodyHtml = True
-                    e_mail.Body &= "<" & "html><body><img src=cid:@@IMAGE@@/><br></body></html>"
+                    e_mail.Body &= "<" & "html><body><img src=""cid:@@IMAGE@@""/><br></body></html>"
 
                     Dim contentid As String = Path.GetFileName(imagemnocorpo).Replace(".", "")
                     Dim fullpathToImage As String = imagemnocorpo

@@ -297,9 +297,8 @@ Module funcoesgerais
             combonomelista.SelectedIndex = 0
         End If
 
-        ' With two or more files the first one is selected. With exactly one file found, the combo
-        ' stays with no selection after the Clear above.
-        If combonomelista.Items.Count > 1 Then
+        ' With one or more files the first one is selected.
+        If combonomelista.Items.Count > 0 Then
             combonomelista.SelectedIndex = 0
         End If
 
@@ -482,11 +481,12 @@ Module funcoesgerais
                     End Select
 
                 Loop
-                ' On any read or format error the reader is closed and the error is swallowed.
-                ' Items added before the failure remain in the view.
+                ' On any read or format error the reader is closed and the user is told that only
+                ' the items added before the failure, which remain in the view, were read.
                 xmlreader.Close()
             Catch ex As Exception
                 xmlreader.Close()
+                MsgBox("Erro ao Ler a Lista de E-mails: " & nomelista & vbCr & "Somente os registros anteriores ao erro foram carregados!", MsgBoxStyle.Exclamation, nomeaplicativo)
             End Try
         End If
     End Sub
@@ -1200,7 +1200,7 @@ Module funcoesgerais
         End If
 
         'Cuidado ao realizar manutenção nessa parte do codigo
-        If validaremail(novoemail) = True Or novoemail = "" Then
+        If validaremail(novoemail) = False Or novoemail = "" Then
             frmprincipal.statusservidor.Text = "E-mail Inválido: " & novoemail
             adicionaitemnalistaemail = Nothing
         Else
@@ -1303,7 +1303,7 @@ Module funcoesgerais
     ''' every call, and a Nothing argument makes IsMatch throw ArgumentNullException.
     ''' </summary>
     Public Function validaremail(ByVal email As String) As Boolean
-        Dim filtro As String = " ^ ([a-zA-Z0-9_\-\.]+)@((\[[0-9]{1,3}\.[0-9]{1,3}\.[0-9]{1,3}\.)|(([a-zA-Z0-9\-]+\.)+))([a-zA-Z]{2,4}|[0-9]{1,3})(\]?)$"
+        Dim filtro As String = "^([a-zA-Z0-9_\-\.]+)@((\[[0-9]{1,3}\.[0-9]{1,3}\.[0-9]{1,3}\.)|(([a-zA-Z0-9\-]+\.)+))([a-zA-Z]{2,}|[0-9]{1,3})(\]?)$"
         Dim verificar As New Regex(filtro)
         If verificar.IsMatch(email) Then
             Return True

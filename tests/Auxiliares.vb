@@ -68,6 +68,13 @@ Module Auxiliares
         Return mensagens
     End Function
 
+    ' O corpo HTML de uma mensagem com anexos, em base64 quando tem acentos.
+    Public Function HtmlDaMensagem(mensagem As String) As String
+        Dim parte As Match = Regex.Match(mensagem, "content-type: text/html[^\n]*\ncontent-transfer-encoding: (\S+)\r?\n\r?\n(.*?)\r?\n\r?\n", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+        If parte.Groups(1).Value.ToLower() <> "base64" Then Return parte.Groups(2).Value
+        Return Text.Encoding.UTF8.GetString(Convert.FromBase64String(parte.Groups(2).Value.Replace(vbCr, "").Replace(vbLf, "")))
+    End Function
+
     Public Function CodigoRecebido(destinatario As String) As String
         Dim mensagens As List(Of String) = CorreioPara(destinatario)
         If mensagens.Count = 0 Then Return ""

@@ -64,7 +64,7 @@ Public Class CadastroEmailsTests
     <Fact>
     Public Sub ImportaUmEnderecoPorLinhaETextoLivreEmListaExistente()
         Dim porlinha As String = Path.Combine(Pasta, "lista.txt")
-        File.WriteAllText(porlinha, "ana@imp.example" & vbCrLf & "bruno@imp.example" & vbCrLf & "ana@imp.example" & vbCrLf & "carla@imp.example" & vbCrLf)
+        File.WriteAllText(porlinha, "ana@imp.example" & vbCrLf & "bruno@imp.example" & vbCrLf & vbCrLf & "ana@imp.example" & vbCrLf & "lixo-sem-arroba" & vbCrLf & "carla@imp.example" & vbCrLf)
         Dim textolivre As String = Path.Combine(Pasta, "contatos.csv")
         File.WriteAllText(textolivre, "nome,email,cidade" & vbCrLf & "Joao,joao@livre.example,Recife" & vbCrLf & "Maria,ana@imp.example,Natal" & vbCrLf & "Rita,rita@livre.example,Belem" & vbCrLf)
 
@@ -84,6 +84,22 @@ Public Class CadastroEmailsTests
         Assert.Equal(5, lista.Items.Count)
         Assert.Contains(lista.Items.Cast(Of ListViewItem), Function(i) i.SubItems(1).Text = "rita@livre.example" AndAlso i.SubItems(2).Text = "Rita")
         Assert.False(Telas.frmaguarde.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub ListaComRegistroInvalidoAvisaQueFoiLidaEmParte()
+        Dim lista As New ListView
+        For Each codigo In {"1", "x2", "3"}
+            lista.Items.Add(New ListViewItem({codigo, "c" & codigo & "@lista.example", "", "", "16/12/2026", "0", "", ""}))
+        Next
+        salvalistaemailsxml("Quebrada", False, lista)
+        Telas.frmprincipal.cmdcadastroemails.PerformClick()
+        Dim c = Telas.frmcadastroemails
+        c.combonomelista.Text = "Quebrada.xml"
+        Responde(DialogResult.OK)
+        c.cmdbuscar.PerformClick()
+        Assert.Equal(0, Pendentes)
+        Assert.Equal(1, c.listaemails.Items.Count)
     End Sub
 
     ' Compra do pacote 0001 até a página de pagamento; devolve o código da transação que a página

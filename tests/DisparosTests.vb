@@ -54,11 +54,18 @@ Public Class DisparosTests
 
         Dim assunto As String = Unico("Aplicativo ")
         f.txtassunto.Text = assunto
+        Dim imagem As String = IO.Path.Combine(Pasta, "logo.png")
+        IO.File.Copy(IO.Path.Combine(App_Path(), "..", "..", "..", "..", "src", "Resources", "blank.png"), imagem)
+        f.tabfuncoes.SelectedTab = f.TabPage5
+        f.chkimageminicio.Checked = True
+        Responde(imagem)
+        f.Cmdbuscar.PerformClick()
         f.tabfuncoes.SelectedTab = f.TabPage1
         f.cmdiniciaenvio.PerformClick()
         Assert.Equal("1", f.lbltotal.Text)
         Assert.Equal("19", New Dadosdisparos().retornatotaldisparos(email))
         Assert.Contains(assunto, CorreioPara(f.listaemails.Items(0).SubItems(1).Text).Last())
+        Assert.Contains("<img src=""cid:logopng""/>", HtmlDaMensagem(CorreioPara(f.listaemails.Items(0).SubItems(1).Text).Last()))
     End Sub
 
     <Fact>

@@ -6,7 +6,7 @@ Public Class EnvioTests
     Private Sub GravaLista(nome As String, ParamArray emails() As String)
         Dim lista As New ListView
         For Each email In emails
-            lista.Items.Add(adicionaitemnalistaemail(email, lista, lista.Items.Count + 1, "", "", "", ""))
+            lista.Items.Add(New ListViewItem({CStr(lista.Items.Count + 1), email, "", "", Format(Now, "dd/MM/yyyy"), "0", "", ""}))
         Next
         salvalistaemailsxml(nome, False, lista)
     End Sub
@@ -139,6 +139,7 @@ Public Class EnvioTests
             Dim recebida As String = CorreioPara(destino).Last()
             Assert.Contains(assunto.Replace(" ", "=20"), recebida.Replace(" ", "=20"))
             Assert.Contains("content-id: <logopng>", recebida.ToLower())
+            Assert.Contains("<img src=""cid:logopng""/>", HtmlDaMensagem(recebida))
         Next
         f.cmdverdados.PerformClick()
         Assert.True(f.framedadosservidor.Visible)

@@ -16,5 +16,8 @@ Public Class InicioTests
             Assert.Equal(esperados(i - 1), INI.retornaopcaopadrao(Format(i, "0#")))
         Next
         Assert.Equal(60, INI.retornaopcaointpadrao("01"))
+
+        Assert.True(INI.gravaropcaopadrao("7", True))
+        Assert.True(INI.retornaopcaopadrao("7"))
     End Sub
 End Class

@@ -188,6 +188,18 @@ Public Class PrincipalTests
             Dim destino As String = Path.Combine(Pasta, "instalador.exe")
             Assert.True(Espera(Function() File.Exists(destino) AndAlso Pendentes = 0))
             Assert.Equal("instalador", File.ReadAllText(destino))
+            Assert.True(Espera(Function() Telas.frmprincipal.Visible AndAlso a.cmdatualiza.Enabled))
+
+            ' um download que falha também devolve a janela principal e o botão
+            a.Close()
+            Assert.True(parametros.Atualizarparametros("1", "9.9.9", New Uri(Path.Combine(Pasta, "naoexiste.bin")).AbsoluteUri))
+            Telas.frmprincipal.cmdatualizasistema.PerformClick()
+            a = Telas.frmabout
+            Responde(DialogResult.OK)
+            a.cmdatualiza.PerformClick()
+            Assert.True(Espera(Function() Telas.frmprincipal.statusservidor.Text = "Erro ao Baixar Pacote..."))
+            Assert.True(Telas.frmprincipal.Visible)
+            Assert.True(a.cmdatualiza.Enabled)
         Finally
             parametros.Atualizarparametros("1", "1.2.1.0", link)
         End Try

@@ -12,6 +12,21 @@ Public Class ServidoresTests
     End Sub
 
     <Fact>
+    Public Sub SemOSiteDeConfiguracoesOInicioMostraAJanelaPrincipal()
+        Dim site As String = IO.Path.Combine(App_Path(), "..", "..", "..", "..", "stubs", "site", "spamlive.config")
+        IO.File.Move(site, site & ".fora")
+        Try
+            ConfigNova()
+            Inicia()
+        Finally
+            IO.File.Move(site & ".fora", site)
+        End Try
+        Assert.True(Telas.frmprincipal.Visible)
+        Assert.Equal("BuscaEmails... Sem Conexão...", Telas.frmprincipal.statusservidor.Text)
+        Telas.frmprincipal.Close()
+    End Sub
+
+    <Fact>
     Public Sub LicencaSemCompraNoBancoNaoAtivaPacote()
         ConfigNova()
         configuracoespadraodosistema(False)
