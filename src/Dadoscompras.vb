@@ -178,13 +178,10 @@ Public Class Dadoscompras
         objCommand.Parameters.AddWithValue("@id", id)
         objCommand.Parameters.AddWithValue("@email", email)
         objConexao.Open()
-        Try
-            dr = New SqlDataAdapter(objCommand)
-            dr.Fill(ds)
-            tabela = ds.Tables(0)
-        Finally
-            objConexao.Close()
-        End Try
+        dr = New SqlDataAdapter(objCommand)
+        dr.Fill(ds)
+        tabela = ds.Tables(0)
+        objConexao.Close()
         If tabela.Rows.Count = 0 Then
             Return CDate("")
         Else
@@ -261,7 +258,6 @@ Public Class Dadoscompras
                 Return dataservidor.AddMinutes(ajuste)
             End If
         Catch ex As Exception
-            objConexao.Close()
             frmprincipal.statusservidor.Text = "Não foi Possível Recuperar Horário do Servidor... Verifique sua Conexão...  "
             Return CDate("")
         End Try
@@ -480,7 +476,6 @@ Public Class Dadoscompras
             Next
             Return False
         Catch ex As Exception
-            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Verificar registro de email no Servidor..."
             Return False
         End Try
@@ -512,7 +507,6 @@ Public Class Dadoscompras
                 Return True
             End If
         Catch ex As Exception
-            objConexao.Close()
             frmprincipal.statusservidor.Text = "Erro ao Verificar ID da Compra... " & codigoid
             Return False
         End Try

@@ -421,13 +421,10 @@ Public Class Dadosdisparos
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@email", If(email, String.Empty))
         objConexao.Open()
-        Try
-            Dim da As New SqlDataAdapter(objCommand)
-            da.Fill(dsConsulta)
-            dtConsulta = dsConsulta.Tables(0)
-        Finally
-            objConexao.Close()
-        End Try
+        Dim da As New SqlDataAdapter(objCommand)
+        da.Fill(dsConsulta)
+        dtConsulta = dsConsulta.Tables(0)
+        objConexao.Close()
         If dtConsulta.Rows.Count = 0 Then
             Return ""
         Else
@@ -453,13 +450,10 @@ Public Class Dadosdisparos
         objCommand.Parameters.Clear()
         objCommand.Parameters.AddWithValue("@email", If(email, String.Empty))
         objConexao.Open()
-        Try
-            Dim da As New SqlDataAdapter(objCommand)
-            da.Fill(dsConsulta)
-            dtConsulta = dsConsulta.Tables(0)
-        Finally
-            objConexao.Close()
-        End Try
+        Dim da As New SqlDataAdapter(objCommand)
+        da.Fill(dsConsulta)
+        dtConsulta = dsConsulta.Tables(0)
+        objConexao.Close()
 
         If dtConsulta.Rows.Count = 0 Then
             Return False
