@@ -13,13 +13,14 @@ Public Class ServidoresTests
 
     <Fact>
     Public Sub SemOSiteDeConfiguracoesOInicioMostraAJanelaPrincipal()
-        Dim site As String = IO.Path.Combine(App_Path(), "..", "..", "..", "..", "stubs", "site", "spamlive.config")
-        IO.File.Move(site, site & ".fora")
+        ' o site não responde: os pedidos vão a um proxy em uma porta onde nada escuta
+        Dim proxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:9")
         Try
             ConfigNova()
             Inicia()
         Finally
-            IO.File.Move(site & ".fora", site)
+            Net.WebRequest.DefaultWebProxy = proxy
         End Try
         Assert.True(Telas.frmprincipal.Visible)
         Assert.Equal("BuscaEmails... Sem Conexão...", Telas.frmprincipal.statusservidor.Text)
