@@ -60,7 +60,7 @@ tls.set_ciphers("DEFAULT@SECLEVEL=0")
 tls.load_cert_chain(os.environ["CERTIFICADO"], os.environ["CHAVE"])
 laco = asyncio.new_event_loop()
 laco.run_until_complete(laco.create_server(lambda: SMTP(Debugging(sys.stdout), tls_context=tls, require_starttls=True,
-    authenticator=lambda servidor, sessao, envelope, mecanismo, dados: AuthResult(success=True, auth_data=dados)), "127.0.0.1", 587))
+    authenticator=lambda *pedido: AuthResult(success=True)), "127.0.0.1", 587))
 laco.run_forever()' >> /tmp/buscaemails-correio.log 2>&1 < /dev/null &
 fi
 if ! (exec 3<>/dev/tcp/127.0.0.1/80) 2>/dev/null; then
