@@ -4,7 +4,7 @@ Imports System.Data.SqlClient
 ''' Wraps every read and write on the produtos table behind one SqlConnection and one SqlCommand
 ''' held in fields. Each method repoints the shared command by setting CommandText and Connection,
 ''' opens the connection, executes or fills, then closes it. GravarprodutoJanelaExterna builds a new
-''' row from retornanovocodigoprodutos and BuscaHoraServvaloritemor, then hands it to Gravarproduto,
+''' row from retornanovocodigoprodutos and BuscaHoraServidor, then hands it to Gravarproduto,
 ''' while produtosObj carries row values into Gravarproduto and Atualizarproduto. Methods wrapped in
 ''' Try report failure by writing to frmprincipal.statusservidor and returning False or Nothing; the
 ''' others let exceptions reach the caller. Because the command and connection are shared, calls on
@@ -109,9 +109,9 @@ Public Class Dadosprodutos
         'Coloquei o tratamento abaixo pois quando o servidor de Internet (Discawebhost estava com problemas nas consultas, então coloquei esse tratamento para pegar a hora do meu computador neste caso, quando isso ocorrer
         Dim pData As Date = #12:00:00 AM#
         Try
-            ' BuscaHoraServvaloritemor catches its own errors and returns Nothing, so this Catch
+            ' BuscaHoraServidor catches its own errors and returns Nothing, so this Catch
             ' only covers what escapes it.
-            pData = BuscaHoraServvaloritemor()
+            pData = BuscaHoraServidor()
         Catch ex As Exception
             'ignorar o erro
         End Try
@@ -167,7 +167,7 @@ Public Class Dadosprodutos
     ''' time four minutes earlier. On failure it sets the status text and returns Nothing, which for
     ''' Date is its default value.
     ''' </summary>
-    Public Function BuscaHoraServvaloritemor(Optional ByVal ajuste As Double = 0) As Date
+    Public Function BuscaHoraServidor(Optional ByVal ajuste As Double = 0) As Date
         'Ajuste...se a hora do servidor estiver com atraso 4 para a frente então setar como -4
         Dim dtb04 As New DataTable()
         Dim dtsDados = New DataSet()
@@ -189,14 +189,14 @@ Public Class Dadosprodutos
             Dim strData As String = row04.Item(0).ToString
             Dim pData As DateTime = strData
             If ajuste = 0 Then
-                BuscaHoraServvaloritemor = pData
+                BuscaHoraServidor = pData
             Else
-                BuscaHoraServvaloritemor = pData.AddMinutes(ajuste)
+                BuscaHoraServidor = pData.AddMinutes(ajuste)
             End If
         Catch ex As Exception
             objConexao.Close()
             frmprincipal.statusservidor.Text = "Não foi Possível Recuperar Horário do Servvaloritemor... Verifique sua Conexão...  "
-            BuscaHoraServvaloritemor = Nothing
+            BuscaHoraServidor = Nothing
         End Try
     End Function
 

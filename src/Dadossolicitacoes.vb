@@ -182,9 +182,9 @@ Public Class Dadossolicitacoes
         novocodigo = retornanovocodigosolicitacoes()
         Dim datahorabanco As DateTime = Nothing
         Try
-            ' An adjustment of 0 returns the server time unchanged. BuscaHoraServemailor catches
+            ' An adjustment of 0 returns the server time unchanged. BuscaHoraServidor catches
             ' its own failures and returns Nothing in that case.
-            datahorabanco = BuscaHoraServemailor(0)
+            datahorabanco = BuscaHoraServidor(0)
         Catch ex As Exception
 
         End Try
@@ -251,7 +251,7 @@ Public Class Dadossolicitacoes
     ''' and -5 takes off five minutes. On error it sets the status label and returns Nothing, which
     ''' for a DateTime is DateTime.MinValue.
     ''' </summary>
-    Public Function BuscaHoraServemailor(ajuste As Double) As DateTime
+    Public Function BuscaHoraServidor(ajuste As Double) As DateTime
         Dim objDt As New DataTable
         Dim objDs As New DataSet
         Dim strdatahora As String

@@ -206,7 +206,7 @@ Public Class Dadosemails
     ''' Reads the database server's clock and shifts it by ajuste minutes. For example, -180 returns
     ''' the server time three hours earlier.
     ''' </summary>
-    Public Function BuscaHoraServresponsavelor(ajuste As Double) As DateTime
+    Public Function BuscaHoraServidor(ajuste As Double) As DateTime
         Dim objDataTable As New DataTable
         Dim objDataSet As New DataSet
         Dim retorno As String
@@ -369,7 +369,7 @@ Public Class Dadosemails
     ''' Looks up the keywords stored for an address after trimming surrounding spaces. A Nothing
     ''' argument throws on Trim, and there is no Catch for it.
     ''' </summary>
-    Public Function retornapalavrasemail(emailemail As String) As String
+    Public Function retornapalavrasemail(email As String) As String
         Dim objDataTable As New DataTable
         Dim objDataSet As New DataSet
         Dim palavras As String = ""
@@ -377,7 +377,7 @@ Public Class Dadosemails
         objCommand.CommandText = strInstrucao
         objCommand.Connection = objConexao
         objCommand.Parameters.Clear()
-        objCommand.Parameters.AddWithValue("@email", emailemail.Trim)
+        objCommand.Parameters.AddWithValue("@email", email.Trim)
         objConexao.Open()
         Try
             Dim objDataAdapter As New SqlDataAdapter(objCommand)
@@ -402,7 +402,7 @@ Public Class Dadosemails
     ''' Checks for an exact match on all three values together. Nothing values become "", and an
     ''' equality test against "" never matches a NULL column, so such rows count as absent.
     ''' </summary>
-    Public Function verificaseemaileresponsavelexistemnoservresponsavelor(responsavel As String, email As String, palavras As String) As Boolean
+    Public Function verificaseemaileresponsavelexistemnoservidor(responsavel As String, email As String, palavras As String) As Boolean
         Dim objDataTable As New DataTable
         Dim objDataSet As New DataSet
         Try

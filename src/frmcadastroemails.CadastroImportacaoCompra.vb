@@ -563,7 +563,7 @@ Partial Public Class frmcadastroemails
         ' only, and the panels stay switched to the payment view.
         Try
             frmpaginaweb.Show()
-            If frmpaginaweb.AdquririrPacote(txtnomecliente.Text, txtemailcliente.Text, txtdddcliente.Text, txtnumerocliente.Text, codigoitem, nomeitem, valoritem) Then
+            If frmpaginaweb.AdquirirPacote(txtnomecliente.Text, txtemailcliente.Text, txtdddcliente.Text, txtnumerocliente.Text, codigoitem, nomeitem, valoritem) Then
                 frmprincipal.statusservidor.Text = "Aguardando Pagamento..."
             End If
         Catch ex As Exception

@@ -394,7 +394,7 @@ Public Class frmenviaemails
             frmprincipal.statusservidor.Text = "Solicitação Iniciada com Sucesso!"
         End If
         frmpaginaweb.Show()
-        If frmpaginaweb.AdquririrPacote(txtnomecliente.Text, txtemailcliente.Text, txtdddcliente.Text, txtnumerocliente.Text, codigoitem, opcao.Text, valor.Text.Replace("R$", "").Trim) Then
+        If frmpaginaweb.AdquirirPacote(txtnomecliente.Text, txtemailcliente.Text, txtdddcliente.Text, txtnumerocliente.Text, codigoitem, opcao.Text, valor.Text.Replace("R$", "").Trim) Then
             frmprincipal.statusservidor.Text = "Aguardando Pagamento..."
         End If
     End Sub

@@ -43,7 +43,7 @@ Public Class frmpaginaweb
 
 
     End Sub
-    Public Function AdquririrPacote(ByVal nomecliente As String, ByVal emailcliente As String, ByVal dddtelefonecliente As String, ByVal numerotelefone As String, ByVal codigoitem As String, ByVal descricaopacote As String, ByVal valorpacote As String) As Boolean
+    Public Function AdquirirPacote(ByVal nomecliente As String, ByVal emailcliente As String, ByVal dddtelefonecliente As String, ByVal numerotelefone As String, ByVal codigoitem As String, ByVal descricaopacote As String, ByVal valorpacote As String) As Boolean
 
         Try
             lblcoditem.Text = codigoitem

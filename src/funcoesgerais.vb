@@ -209,40 +209,40 @@ Module funcoesgerais
     ''' "1". With codes "0000003" and "0000010" the result is "11", returned without zero padding.
     ''' </summary>
     Public Function retornanovocodigoemail(ByVal nomelista As String, ByVal listaemails As Windows.Forms.ListView) As String
-        Dim mnormaicod As Integer = 0
+        Dim maiorcodigo As Integer = 0
         Dim contador As Integer
         For contador = 0 To listaemails.Items.Count - 1
             Dim codigoatual As Integer
             ' Implicit conversion of the item text to Integer. Padded text like "0000012" becomes
             ' 12, while non-numeric text throws InvalidCastException.
             codigoatual = listaemails.Items.Item(contador).Text
-            If codigoatual > mnormaicod Then
-                mnormaicod = codigoatual
+            If codigoatual > maiorcodigo Then
+                maiorcodigo = codigoatual
             End If
         Next
         ' The new code is the maximum plus one, so deleted codes below the maximum are never
         ' reused.
-        mnormaicod = mnormaicod + 1
+        maiorcodigo = maiorcodigo + 1
 
-        Return mnormaicod
+        Return maiorcodigo
     End Function
 
     ''' <summary>
     ''' Same max-plus-one rule for the server list. An empty list yields "1".
     ''' </summary>
     Public Function retornanovocodigoservidor(ByVal listaservidores As Windows.Forms.ListView) As String
-        Dim mnormaicod As Integer = 0
+        Dim maiorcodigo As Integer = 0
         Dim contador As Integer
         For contador = 0 To listaservidores.Items.Count - 1
             Dim codigoatual As Integer
             codigoatual = listaservidores.Items.Item(contador).Text
-            If codigoatual > mnormaicod Then
-                mnormaicod = codigoatual
+            If codigoatual > maiorcodigo Then
+                maiorcodigo = codigoatual
             End If
         Next
-        mnormaicod = mnormaicod + 1
+        maiorcodigo = maiorcodigo + 1
 
-        Return mnormaicod
+        Return maiorcodigo
     End Function
 
 
@@ -895,17 +895,17 @@ Module funcoesgerais
     ''' text-to-Integer conversion as retornanovocodigoemail.
     ''' </summary>
     Public Function retornamaiorcodigodalista(ByVal listaemails As Windows.Forms.ListView) As Integer
-        Dim mnormaicod As Integer = 0
+        Dim maiorcodigo As Integer = 0
         Dim contador As Integer
         For contador = 0 To listaemails.Items.Count - 1
             Dim codigoatual As Integer
             codigoatual = listaemails.Items.Item(contador).Text
-            If codigoatual > mnormaicod Then
-                mnormaicod = codigoatual
+            If codigoatual > maiorcodigo Then
+                maiorcodigo = codigoatual
             End If
         Next
 
-        Return mnormaicod
+        Return maiorcodigo
     End Function
 
     ''' <summary>
@@ -1289,9 +1289,9 @@ Module funcoesgerais
         Dim contador As Integer
         For contador = 0 To listaemails.Items.Count - 1
             'email
-            Dim codigoatual64 As String
-            codigoatual64 = listaemails.Items.Item(contador).SubItems(1).Text
-            If codigoatual64 = email Then
+            Dim emailatual As String
+            emailatual = listaemails.Items.Item(contador).SubItems(1).Text
+            If emailatual = email Then
                 Return True
             End If
         Next
