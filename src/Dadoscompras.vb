@@ -336,7 +336,7 @@ Public Class Dadoscompras
         Dim tabela As New DataTable
         Dim ds As New DataSet
         Dim dr As SqlDataAdapter
-        Dim codconta As String = ""
+        Dim memo02 As String = ""
 
         strInstrucao = "SELECT * FROM compras where codigo = @codigo"
         objCommand.CommandText = strInstrucao
@@ -357,11 +357,11 @@ Public Class Dadoscompras
             For Each registro As DataRow In tabela.Rows
                 With frmprincipal.lstcompras
                     Dim lstItem As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem
-                    codconta = registro("memo02").ToString
+                    memo02 = registro("memo02").ToString
                 End With
             Next
         End If
-        Return Crypto.Decrypt(codconta)
+        Return Crypto.Decrypt(memo02)
     End Function
 
     ''' <summary>
@@ -372,7 +372,7 @@ Public Class Dadoscompras
         Dim tabela As New DataTable
         Dim ds As New DataSet
         Dim dr As SqlDataAdapter
-        Dim codconta As String = ""
+        Dim email As String = ""
 
         strInstrucao = "SELECT * FROM compras where codigo = @codigo"
         objCommand.CommandText = strInstrucao
@@ -393,11 +393,11 @@ Public Class Dadoscompras
             For Each registro As DataRow In tabela.Rows
                 With frmprincipal.lstcompras
                     Dim lstItem As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem
-                    codconta = registro("email").ToString
+                    email = registro("email").ToString
                 End With
             Next
         End If
-        Return codconta
+        Return email
     End Function
 
     ''' <summary>
@@ -408,7 +408,7 @@ Public Class Dadoscompras
         Dim tabela As New DataTable
         Dim ds As New DataSet
         Dim dr As SqlDataAdapter
-        Dim codconta As String = ""
+        Dim codigoitem As String = ""
 
         strInstrucao = "SELECT * FROM compras where email = @email"
         objCommand.CommandText = strInstrucao
@@ -429,11 +429,11 @@ Public Class Dadoscompras
             For Each registro As DataRow In tabela.Rows
                 With frmprincipal.lstcompras
                     Dim lstItem As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem
-                    codconta = registro("codigoitem").ToString
+                    codigoitem = registro("codigoitem").ToString
                 End With
             Next
         End If
-        Return codconta
+        Return codigoitem
     End Function
 
     ''' <summary>
@@ -520,7 +520,7 @@ Public Class Dadoscompras
         Dim tabela As New DataTable
         Dim ds As New DataSet
         Dim dr As SqlDataAdapter
-        Dim codconta As String = ""
+        Dim codigoitem As String = ""
 
         strInstrucao = "SELECT * FROM compras where id = @id"
         objCommand.CommandText = strInstrucao
@@ -541,12 +541,12 @@ Public Class Dadoscompras
             For Each registro As DataRow In tabela.Rows
                 With frmprincipal.lstcompras
                     Dim lstItem As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem
-                    codconta = registro("codigoitem").ToString
+                    codigoitem = registro("codigoitem").ToString
                 End With
             Next
         End If
 
-        Return codconta
+        Return codigoitem
     End Function
 
 

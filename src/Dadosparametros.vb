@@ -190,7 +190,7 @@ Public Class Dadosparametros
         Dim tabela As New DataTable
         Dim ds As New DataSet
         Dim dr As SqlDataAdapter
-        Dim codconta As String = ""
+        Dim memo02 As String = ""
 
         strInstrucao = "SELECT * FROM parametros where codigo = @codigo"
         objCommand.CommandText = strInstrucao
@@ -211,19 +211,19 @@ Public Class Dadosparametros
             For Each registro As DataRow In tabela.Rows
                 With frmprincipal.lstcompras
                     Dim lstItem As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem
-                    codconta = registro("memo02").ToString
+                    memo02 = registro("memo02").ToString
                 End With
             Next
         End If
 
-        Return Crypto.Decrypt(codconta)
+        Return Crypto.Decrypt(memo02)
     End Function
 
     Public Function retornatexto02parametros(ByVal codigoparametro As String) As String
         Dim tabela As New DataTable
         Dim ds As New DataSet
         Dim dr As SqlDataAdapter
-        Dim codconta As String = ""
+        Dim texto02 As String = ""
         If Left(codigoparametro, 1) = "I" Then 'Campo Interno
             Return "parametro INTERNO COD." & codigoparametro
         End If
@@ -248,12 +248,12 @@ Public Class Dadosparametros
             For Each registro As DataRow In tabela.Rows
                 With frmprincipal.lstcompras
                     Dim lstItem As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem
-                    codconta = registro("texto02").ToString
+                    texto02 = registro("texto02").ToString
                 End With
             Next
         End If
 
-        Return codconta
+        Return texto02
     End Function
 
     ''' <summary>
@@ -264,7 +264,7 @@ Public Class Dadosparametros
         Dim tabela As New DataTable
         Dim ds As New DataSet
         Dim dr As SqlDataAdapter
-        Dim codconta As String = ""
+        Dim texto04 As String = ""
 
         strInstrucao = "SELECT * FROM parametros where texto02 = @texto02"
         objCommand.CommandText = strInstrucao
@@ -285,12 +285,12 @@ Public Class Dadosparametros
             For Each registro As DataRow In tabela.Rows
                 With frmprincipal.lstcompras
                     Dim lstItem As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem
-                    codconta = registro("texto04").ToString
+                    texto04 = registro("texto04").ToString
                 End With
             Next
         End If
 
-        Return codconta
+        Return texto04
     End Function
 
 

@@ -269,7 +269,7 @@ Public Class Dadosparametrosservidor
         Dim dtDados As New DataTable
         Dim da As SqlDataAdapter
         Dim ds As New DataSet
-        Dim versao As String = ""
+        Dim linkupdate As String = ""
 
         strInstrucao = "SELECT linkupdate FROM parametros where codigo = @codigo"
         objCommand.CommandText = strInstrucao
@@ -303,7 +303,7 @@ Public Class Dadosparametrosservidor
 
             Next
 
-            Return versao
+            Return linkupdate
 
         End If
 

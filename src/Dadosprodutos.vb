@@ -59,7 +59,7 @@ Public Class Dadosprodutos
     ''' Returns codigo and descricaoitem for every product, or Nothing after a failure.
     ''' </summary>
     Public Function Consultarprodutos() As DataTable
-        Dim dtb06 As New DataTable()
+        Dim tabela As New DataTable()
         Dim dtsDados = New DataSet()
         Try
             strInstrucao = "SELECT codigo, descricaoitem FROM produtos"
@@ -70,9 +70,9 @@ Public Class Dadosprodutos
             daAdapter = New SqlDataAdapter(objCommand)
             ' Fill puts the single result set in Tables(0).
             daAdapter.Fill(dtsDados)
-            dtb06 = dtsDados.Tables(0)
+            tabela = dtsDados.Tables(0)
             objConexao.Close()
-            Consultarprodutos = dtb06
+            Consultarprodutos = tabela
         Catch ex As Exception
             objConexao.Close()
             Consultarprodutos = Nothing
@@ -133,7 +133,7 @@ Public Class Dadosprodutos
     ''' makes MAX return NULL, ToString gives "", and the result is 1.
     ''' </summary>
     Private Function retornanovocodigoprodutos() As Integer
-        Dim dtb09 As New DataTable()
+        Dim tabela As New DataTable()
         Dim dataSet As New DataSet()
         Dim strUltimocodigogerado As String = ""
 
@@ -145,13 +145,13 @@ Public Class Dadosprodutos
             Dim xDataadapter As SqlDataAdapter
             xDataadapter = New SqlDataAdapter(objCommand)
             xDataadapter.Fill(dataSet)
-            dtb09 = dataSet.Tables(0)
+            tabela = dataSet.Tables(0)
         Finally
             objConexao.Close()
         End Try
         ' MAX returns exactly one row, so this loop reads a single value.
-        For Each rowx As DataRow In dtb09.Rows
-            strUltimocodigogerado = rowx(0).ToString
+        For Each registro As DataRow In tabela.Rows
+            strUltimocodigogerado = registro(0).ToString
         Next
         Dim intCodigo As Integer = 0
         ' Skips conversion for a NULL or non-numeric result, leaving 0 so the count starts at 1.
@@ -169,7 +169,7 @@ Public Class Dadosprodutos
     ''' </summary>
     Public Function BuscaHoraServidor(Optional ByVal ajuste As Double = 0) As Date
         'Ajuste...se a hora do servidor estiver com atraso 4 para a frente então setar como -4
-        Dim dtb04 As New DataTable()
+        Dim tabela As New DataTable()
         Dim dtsDados = New DataSet()
 
 
@@ -181,12 +181,12 @@ Public Class Dadosprodutos
             Dim vrfAdapter As SqlDataAdapter
             vrfAdapter = New SqlDataAdapter(objCommand)
             vrfAdapter.Fill(dtsDados)
-            dtb04 = dtsDados.Tables(0)
+            tabela = dtsDados.Tables(0)
             objConexao.Close()
-            Dim row04 As DataRow = dtb04.Rows(0)
+            Dim registro As DataRow = tabela.Rows(0)
             ' The value goes through a string and is converted back to DateTime by implicit
             ' conversion under the current culture.
-            Dim strData As String = row04.Item(0).ToString
+            Dim strData As String = registro.Item(0).ToString
             Dim pData As DateTime = strData
             If ajuste = 0 Then
                 BuscaHoraServidor = pData
@@ -234,7 +234,7 @@ Public Class Dadosprodutos
     ''' which can be told apart only by the status bar text.
     ''' </summary>
     Public Function verificasecodigoprodutosexiste(ByVal codigoproduto As String) As Boolean
-        Dim dtb05 As New DataTable()
+        Dim tabela As New DataTable()
         Dim dtsDados = New DataSet()
         Dim strInstrucaoT As String
         Try
@@ -250,9 +250,9 @@ Public Class Dadosprodutos
             Dim daAdapter As SqlDataAdapter
             daAdapter = New SqlDataAdapter(objCommand)
             daAdapter.Fill(dtsDados)
-            dtb05 = dtsDados.Tables(0)
+            tabela = dtsDados.Tables(0)
             objConexao.Close()
-            If dtb05.Rows.Count = 0 Then
+            If tabela.Rows.Count = 0 Then
                 verificasecodigoprodutosexiste = False
             Else
                 verificasecodigoprodutosexiste = True
@@ -270,9 +270,9 @@ Public Class Dadosprodutos
     ''' Catch, so errors go to the caller.
     ''' </summary>
     Public Function retornamemo02produtos(ByVal codigoproduto As String) As String
-        Dim dtb05 As New DataTable()
+        Dim tabela As New DataTable()
         Dim dtsDados = New DataSet()
-        Dim strPermissao As String = ""
+        Dim memo02 As String = ""
         strInstrucao = "SELECT * FROM produtos where codigo = @codigoproduto"
         objCommand.CommandText = strInstrucao
         objCommand.Connection = objConexao
@@ -283,20 +283,20 @@ Public Class Dadosprodutos
             Dim daAdapter As SqlDataAdapter
             daAdapter = New SqlDataAdapter(objCommand)
             daAdapter.Fill(dtsDados)
-            dtb05 = dtsDados.Tables(0)
+            tabela = dtsDados.Tables(0)
         Finally
             objConexao.Close()
         End Try
-        If dtb05.Rows.Count = 0 OrElse Not dtb05.Columns.Contains("memo02") Then
+        If tabela.Rows.Count = 0 OrElse Not tabela.Columns.Contains("memo02") Then
             Return ""
         End If
 
         ' When several rows match, the last one read wins.
-        For Each row As DataRow In dtb05.Rows
+        For Each row As DataRow In tabela.Rows
             Dim lvi As New ListViewItem
-            strPermissao = row("memo02").ToString
+            memo02 = row("memo02").ToString
         Next
-        Return Crypto.Decrypt(strPermissao)
+        Return Crypto.Decrypt(memo02)
     End Function
 
     ''' <summary>
@@ -304,9 +304,9 @@ Public Class Dadosprodutos
     ''' INTERNO COD.I123". Otherwise returns descricaoitem for the matching codigo, or "" when none.
     ''' </summary>
     Public Function retornadescricaoitemprodutos(ByVal codigoproduto As String) As String
-        Dim dtb05 As New DataTable()
+        Dim tabela As New DataTable()
         Dim dtsDados = New DataSet()
-        Dim strPermissao As String = ""
+        Dim descricaoitem As String = ""
 
         ' Left on Nothing returns "", so a Nothing code falls through to the query.
         If Left(codigoproduto, 1) = "I" Then
@@ -323,19 +323,19 @@ Public Class Dadosprodutos
             Dim daAdapter As SqlDataAdapter
             daAdapter = New SqlDataAdapter(objCommand)
             daAdapter.Fill(dtsDados)
-            dtb05 = dtsDados.Tables(0)
+            tabela = dtsDados.Tables(0)
         Finally
             objConexao.Close()
         End Try
-        If dtb05.Rows.Count = 0 Then
+        If tabela.Rows.Count = 0 Then
             Return ""
         End If
 
-        For Each row As DataRow In dtb05.Rows
+        For Each row As DataRow In tabela.Rows
             Dim lvi As New ListViewItem
-            strPermissao = row("descricaoitem").ToString
+            descricaoitem = row("descricaoitem").ToString
         Next
-        Return strPermissao
+        Return descricaoitem
     End Function
 
     ''' <summary>
@@ -344,7 +344,7 @@ Public Class Dadosprodutos
     ''' Trim.
     ''' </summary>
     Public Function retornacodigoitemproduto(ByVal descricaoitemproduto As String) As String
-        Dim dtb05 As New DataTable()
+        Dim tabela As New DataTable()
         Dim dtsDados = New DataSet()
         Dim strCodigoproduto As String = ""
         strInstrucao = "SELECT * FROM produtos where descricaoitem = @descricaoitemproduto"
@@ -357,15 +357,15 @@ Public Class Dadosprodutos
             Dim daAdapter As SqlDataAdapter
             daAdapter = New SqlDataAdapter(objCommand)
             daAdapter.Fill(dtsDados)
-            dtb05 = dtsDados.Tables(0)
+            tabela = dtsDados.Tables(0)
         Finally
             objConexao.Close()
         End Try
-        If dtb05.Rows.Count = 0 Then
+        If tabela.Rows.Count = 0 Then
             Return ""
         End If
 
-        For Each row As DataRow In dtb05.Rows
+        For Each row As DataRow In tabela.Rows
             Dim lvi As New ListViewItem
             strCodigoproduto = row("codigoitem").ToString
         Next
@@ -379,7 +379,7 @@ Public Class Dadosprodutos
     ''' ativo, obs. Returns Nothing when there is no match or the query fails.
     ''' </summary>
     Public Function retornadadosprodutos(ByVal codigoitem As String) As ListViewItem
-        Dim dtb05 As New DataTable()
+        Dim tabela As New DataTable()
         Dim dtsDados = New DataSet()
         Try
             Dim strInstrucaoT As String = "SELECT * FROM produtos where codigoitem = @codigoitem"
@@ -391,14 +391,14 @@ Public Class Dadosprodutos
             Dim daAdapter As SqlDataAdapter
             daAdapter = New SqlDataAdapter(objCommand)
             daAdapter.Fill(dtsDados)
-            dtb05 = dtsDados.Tables(0)
+            tabela = dtsDados.Tables(0)
             objConexao.Close()
-            If dtb05.Rows.Count = 0 Then
+            If tabela.Rows.Count = 0 Then
                 retornadadosprodutos = Nothing
                 Exit Function
             End If
 
-            For Each row As DataRow In dtb05.Rows
+            For Each row As DataRow In tabela.Rows
                 Dim lvi As New ListViewItem
                 lvi.Text = (row("codigo").ToString)
                 lvi.SubItems.Add(row("datacadastro").ToString)

@@ -154,22 +154,22 @@ Public Class Dadosemails
     Public Function GravaremailJanelaExterna(novocodigo As Integer, email As String, responsavel As String, palavras As String, tipobusca As Integer, removido As Boolean, status As Integer, cep As String, telefone As String) As Boolean
         Dim dataservidor = Now()
         If Not (IsDate(dataservidor)) Then dataservidor = Now()
-        Dim crescimento As New emailsObj
-        crescimento.codigo = novocodigo
+        Dim emails As New emailsObj
+        emails.codigo = novocodigo
         ' The registration date is stored as text from the local clock, for example "07/03/2024"
         ' for 7 March, and not as a date value.
-        crescimento.datacadastro = Format(dataservidor, "dd/MM/yyyy")
-        crescimento.email = email
-        crescimento.responsavel = responsavel
-        crescimento.palavras = palavras
-        crescimento.tipobusca = tipobusca
+        emails.datacadastro = Format(dataservidor, "dd/MM/yyyy")
+        emails.email = email
+        emails.responsavel = responsavel
+        emails.palavras = palavras
+        emails.tipobusca = tipobusca
         ' The Boolean is converted into the Integer field by Visual Basic rules, so True is stored
         ' as -1 and False as 0.
-        crescimento.removido = removido
-        crescimento.status = status
-        crescimento.cep = cep
-        crescimento.telefone = telefone
-        Return Gravaremail(crescimento)
+        emails.removido = removido
+        emails.status = status
+        emails.cep = cep
+        emails.telefone = telefone
+        Return Gravaremail(emails)
     End Function
     ''' <summary>
     ''' Computes the next key as the highest codigo plus one. For example, a maximum of 41 gives 42.

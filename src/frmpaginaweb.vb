@@ -50,11 +50,11 @@ Public Class frmpaginaweb
             lblvalor.Text = valorpacote
             lblnomeproduto.Text = descricaopacote
             Dim request As New PaymentRequest()
-            Dim sender As New Phone
+            Dim telefone As New Phone
             lblemailcliente.Text = emailcliente
-            sender.AreaCode = dddtelefonecliente
-            sender.Number = numerotelefone
-            request.Sender = New Sender(nomecliente, emailcliente, sender)
+            telefone.AreaCode = dddtelefonecliente
+            telefone.Number = numerotelefone
+            request.Sender = New Sender(nomecliente, emailcliente, telefone)
 
             If IsNothing(request.Sender) Then
                 MsgBox("Dados do Comprador Incompletos!", MsgBoxStyle.Information, nomeaplicativo)

@@ -84,8 +84,8 @@ ReenviaEmailSMTP:
                 For cnt = 0 To listaanexos.Items.Count - 1
                     strAnexo = listaanexos.Items(cnt).Text
                     If ArquivoExiste(strAnexo) Then
-                        Dim email As New System.Net.Mail.Attachment(strAnexo)
-                        e_mail.Attachments.Add(email)
+                        Dim anexo As New System.Net.Mail.Attachment(strAnexo)
+                        e_mail.Attachments.Add(anexo)
                     End If
                 Next
             End If
@@ -251,8 +251,8 @@ ReenviaEmailSMTP:
                 For cnt = 0 To listaanexos.Items.Count - 1
                     strAnexo = listaanexos.Items(cnt).Text
                     If ArquivoExiste(strAnexo) Then
-                        Dim email As New System.Net.Mail.Attachment(strAnexo)
-                        e_mail.Attachments.Add(email)
+                        Dim anexo As New System.Net.Mail.Attachment(strAnexo)
+                        e_mail.Attachments.Add(anexo)
                     End If
                 Next
             End If
@@ -282,13 +282,13 @@ ReenviaEmailSMTP:
             ' Success returns 1. Unlike EnviarEmailSMTP, nothing is placed on the clipboard here.
             Smtp_Server.Send(e_mail)
 
-            Dim destinatariocorreto As String
+            Dim msgaviso As String
 
-            destinatariocorreto = destinatario & " (Destinatário)" & vbCr & "E-mail Enviado com Sucesso!"
+            msgaviso = destinatario & " (Destinatário)" & vbCr & "E-mail Enviado com Sucesso!"
 
             frmprincipal.statusservidor.Text = "E-mail Enviado com Sucesso! Destinatário: " & destinatario
             If exibemsgbox Then
-                MsgBox(destinatariocorreto, MsgBoxStyle.Information, nomeaplicativo)
+                MsgBox(msgaviso, MsgBoxStyle.Information, nomeaplicativo)
             End If
             Return 1
 

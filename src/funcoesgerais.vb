@@ -1052,7 +1052,7 @@ Module funcoesgerais
             Dim ArquivoINI As String = App_Path() & "config.ini"
             Dim mservidor As String = INI.lerINI("SM1", "01", arquivoiniservidor)
             Dim museracesso As String = INI.lerINI("SM1", "02", arquivoiniservidor)
-            Dim mnomebasedados As String = INI.lerINI("SM1", "03", arquivoiniservidor)
+            Dim mportasmtp As String = INI.lerINI("SM1", "03", arquivoiniservidor)
             Dim msenhaacesso As String = INI.lerINI("SM1", "04", arquivoiniservidor)
 
             If Not mservidor = "" And Not museracesso = "" And Not msenhaacesso = "" Then
@@ -1062,7 +1062,7 @@ Module funcoesgerais
                 frmprincipal.lblservidorsmtp.Text = Crypto.Decrypt(mservidor)
                 frmprincipal.lblsenhasmtp.Text = msenhaacesso
                 frmprincipal.lblusuariosmtp.Text = Crypto.Decrypt(museracesso)
-                frmprincipal.lblportasmtp.Text = Crypto.Decrypt(mnomebasedados)
+                frmprincipal.lblportasmtp.Text = Crypto.Decrypt(mportasmtp)
 
                 Return True
             Else
