@@ -355,10 +355,7 @@ Public Class Dadoscompras
             Return ""
         Else
             For Each registro As DataRow In tabela.Rows
-                With frmprincipal.lstcompras
-                    Dim lstItem As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem
-                    memo02 = registro("memo02").ToString
-                End With
+                memo02 = registro("memo02").ToString
             Next
         End If
         Return Crypto.Decrypt(memo02)
@@ -391,10 +388,7 @@ Public Class Dadoscompras
             Return ""
         Else
             For Each registro As DataRow In tabela.Rows
-                With frmprincipal.lstcompras
-                    Dim lstItem As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem
-                    email = registro("email").ToString
-                End With
+                email = registro("email").ToString
             Next
         End If
         Return email
@@ -427,10 +421,7 @@ Public Class Dadoscompras
             Return ""
         Else
             For Each registro As DataRow In tabela.Rows
-                With frmprincipal.lstcompras
-                    Dim lstItem As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem
-                    codigoitem = registro("codigoitem").ToString
-                End With
+                codigoitem = registro("codigoitem").ToString
             Next
         End If
         Return codigoitem
@@ -539,10 +530,7 @@ Public Class Dadoscompras
             Return ""
         Else
             For Each registro As DataRow In tabela.Rows
-                With frmprincipal.lstcompras
-                    Dim lstItem As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem
-                    codigoitem = registro("codigoitem").ToString
-                End With
+                codigoitem = registro("codigoitem").ToString
             Next
         End If
 

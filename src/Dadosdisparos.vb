@@ -286,8 +286,6 @@ Public Class Dadosdisparos
             Return ""
         Else
             For Each linhadtConsulta As DataRow In dtConsulta.Rows
-                ' montar a linha do listview 
-                Dim linhaListview As New ListViewItem
                 disparosemail = linhadtConsulta("email").ToString
             Next
 
@@ -324,8 +322,6 @@ Public Class Dadosdisparos
             Return ""
         Else
             For Each linhadtConsulta As DataRow In dtConsulta.Rows
-                ' montar a linha do listview 
-                Dim linhaListview As New ListViewItem
                 codigoitem = linhadtConsulta("codigoitem").ToString
             Next
 
@@ -397,8 +393,6 @@ Public Class Dadosdisparos
             Return ""
         Else
             For Each linhadtConsulta As DataRow In dtConsulta.Rows
-                ' montar a linha do listview 
-                Dim linhaListview As New ListViewItem
                 codigoitem = linhadtConsulta("codigoitem").ToString
             Next
 

@@ -209,10 +209,7 @@ Public Class Dadosparametros
             Return ""
         Else
             For Each registro As DataRow In tabela.Rows
-                With frmprincipal.lstcompras
-                    Dim lstItem As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem
-                    memo02 = registro("memo02").ToString
-                End With
+                memo02 = registro("memo02").ToString
             Next
         End If
 
@@ -246,10 +243,7 @@ Public Class Dadosparametros
             Return ""
         Else
             For Each registro As DataRow In tabela.Rows
-                With frmprincipal.lstcompras
-                    Dim lstItem As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem
-                    texto02 = registro("texto02").ToString
-                End With
+                texto02 = registro("texto02").ToString
             Next
         End If
 
@@ -283,10 +277,7 @@ Public Class Dadosparametros
             Return ""
         Else
             For Each registro As DataRow In tabela.Rows
-                With frmprincipal.lstcompras
-                    Dim lstItem As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem
-                    texto04 = registro("texto04").ToString
-                End With
+                texto04 = registro("texto04").ToString
             Next
         End If
 

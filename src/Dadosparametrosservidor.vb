@@ -244,10 +244,7 @@ Public Class Dadosparametrosservidor
             Return ""
         Else
 
-            Dim lvLinha As ListViewItem
-
             For Each linha As DataRow In dtDados.Rows
-                lvLinha = New ListViewItem
 
                 ' The Return inside the loop exits on the first row, so when several rows share
                 ' the code only the first one's value is returned. The loop always runs at least
@@ -294,10 +291,7 @@ Public Class Dadosparametrosservidor
             Return ""
         Else
 
-            Dim lvLinha As ListViewItem
-
             For Each linha As DataRow In dtDados.Rows
-                lvLinha = New ListViewItem
 
                 Return linha.Item("linkupdate").ToString
 

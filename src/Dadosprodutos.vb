@@ -293,7 +293,6 @@ Public Class Dadosprodutos
 
         ' When several rows match, the last one read wins.
         For Each row As DataRow In tabela.Rows
-            Dim lvi As New ListViewItem
             memo02 = row("memo02").ToString
         Next
         Return Crypto.Decrypt(memo02)
@@ -332,7 +331,6 @@ Public Class Dadosprodutos
         End If
 
         For Each row As DataRow In tabela.Rows
-            Dim lvi As New ListViewItem
             descricaoitem = row("descricaoitem").ToString
         Next
         Return descricaoitem
@@ -366,7 +364,6 @@ Public Class Dadosprodutos
         End If
 
         For Each row As DataRow In tabela.Rows
-            Dim lvi As New ListViewItem
             strCodigoproduto = row("codigoitem").ToString
         Next
         Return strCodigoproduto

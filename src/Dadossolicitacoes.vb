@@ -140,7 +140,6 @@ Public Class Dadossolicitacoes
             Else
                 For Each row As DataRow In objDt.Rows
 
-                    Dim objLista As New ListViewItem
                     strcodigo = row("codigoitem").ToString
                 Next
                 Return strcodigo
@@ -385,7 +384,6 @@ Public Class Dadossolicitacoes
             ' Only the value from the last matching row is kept.
             For Each row As DataRow In objDt.Rows
 
-                Dim objLista As New ListViewItem
                 idmemo02 = row("memo02").ToString
 
             Next
@@ -426,7 +424,6 @@ Public Class Dadossolicitacoes
         Else
             For Each row As DataRow In objDt.Rows
 
-                Dim objLista As New ListViewItem
                 nomesolicitacoes = row("nome").ToString
 
             Next

@@ -322,11 +322,9 @@ Public Class Dadosemails
             ' codigo is looked up by equality, but if several rows match, the value from the last
             ' row read wins.
             For Each obDataRow As DataRow In objDataTable.Rows
-                Dim item As New ListViewItem
                 memo02 = obDataRow("memo02").ToString
             Next
-            Dim retorno As String = Crypto.Decrypt(memo02)
-            Return retorno
+            Return Crypto.Decrypt(memo02)
         End If
     End Function
     ''' <summary>
@@ -357,7 +355,6 @@ Public Class Dadosemails
         Else
             ' With several matching rows, the address from the last row read is returned.
             For Each obDataRow As DataRow In objDataTable.Rows
-                Dim item As New ListViewItem
                 email = obDataRow("email").ToString
             Next
             Return email
@@ -392,7 +389,6 @@ Public Class Dadosemails
             ' An address can appear in several rows, and only the keywords of the last row read
             ' are returned.
             For Each obDataRow As DataRow In objDataTable.Rows
-                Dim item As New ListViewItem
                 palavras = obDataRow("palavras").ToString
             Next
             Return palavras
@@ -522,7 +518,6 @@ Public Class Dadosemails
         Dim objDataTable As New DataTable
         Dim objDataSet As New DataSet
         Try
-            Dim seguimento As String = ""
             strInstrucao = "SELECT * FROM emails Where email LIKE '%' + @busca + '%'"
             objCommand.CommandText = strInstrucao
             objCommand.Connection = objConexao
@@ -538,7 +533,6 @@ Public Class Dadosemails
             If objDataTable.Rows.Count = 0 Then
                 Return
             Else
-                Dim lista As New ListView
                 For Each objDataRow As DataRow In objDataTable.Rows
                     Dim item As New ListViewItem
                     ' Columns are read by position: 0 to 5 are codigo, datacadastro, email,
@@ -614,7 +608,6 @@ Public Class Dadosemails
     Public Function verificaqtdemailsporbusca(busca As String) As Integer
         Dim objDataTable As New DataTable
         Dim objDataSet As New DataSet
-        Dim retorno As String = ""
         strInstrucao = "SELECT codigo FROM emails where palavras LIKE '%' + @busca + '%'"
         objCommand.CommandText = strInstrucao
         objCommand.Connection = objConexao
@@ -639,7 +632,6 @@ Public Class Dadosemails
         Dim objDataTable As New DataTable
         Dim objDataSet As New DataSet
         Dim valor As Integer = 1
-        Dim strEmpresa As String = ""
         ' Parameters are cleared before the branch, so the unfiltered query below carries none
         ' left over from an earlier call.
         objCommand.Parameters.Clear()

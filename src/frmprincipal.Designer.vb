@@ -40,7 +40,6 @@ Partial Class frmprincipal
         Me.lblusuariosmtp = New System.Windows.Forms.Label()
         Me.lblportasmtp = New System.Windows.Forms.Label()
         Me.lblsenhasmtp = New System.Windows.Forms.Label()
-        Me.lstcompras = New System.Windows.Forms.ListView()
         Me.framebuscaemails = New System.Windows.Forms.Panel()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.comboseguimento = New System.Windows.Forms.ComboBox()
@@ -143,11 +142,6 @@ Partial Class frmprincipal
         Me.lblportasmtp.Visible = False
         Me.lblsenhasmtp.Name = "lblsenhasmtp"
         Me.lblsenhasmtp.Visible = False
-        '
-        'lstcompras
-        '
-        Me.lstcompras.Name = "lstcompras"
-        Me.lstcompras.Visible = False
         '
         'framebuscaemails
         '
@@ -267,7 +261,6 @@ Partial Class frmprincipal
     Friend WithEvents lblusuariosmtp As System.Windows.Forms.Label
     Friend WithEvents lblportasmtp As System.Windows.Forms.Label
     Friend WithEvents lblsenhasmtp As System.Windows.Forms.Label
-    Friend WithEvents lstcompras As System.Windows.Forms.ListView
     Friend WithEvents framebuscaemails As System.Windows.Forms.Panel
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents comboseguimento As System.Windows.Forms.ComboBox
