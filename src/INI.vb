@@ -8,8 +8,7 @@ Module INI
     ''' </summary>
     Function lerINI(ByVal strKey As String, ByVal strItem As String, ByVal strIniFile As String) As String
         Dim objRetVal As New System.Text.StringBuilder(255)
-        Dim longRetVal As Integer
-        longRetVal = GetPrivateProfileString(strKey, strItem, _
+        GetPrivateProfileString(strKey, strItem, _
                     "", objRetVal, 255, strIniFile)
         Return objRetVal.ToString
     End Function
@@ -123,7 +122,6 @@ Module INI
 
     Sub gravaropcaointpadrao(chave As String, valor As Integer)
         Dim strCaminhoINI As String
-        Dim strVariavel As String
 
         'define o caminho do arquivo
         strCaminhoINI = App_Path() & "config.ini"
@@ -131,7 +129,7 @@ Module INI
         ' The integer is stored as its decimal text, so 42 is written as 42, in the Opcoes section
         ' that retornaopcaointpadrao reads; whether the write succeeded is not reported to the
         ' caller.
-        strVariavel = escreveINI("Opcoes", chave, valor, strCaminhoINI)
+        escreveINI("Opcoes", chave, valor, strCaminhoINI)
 
     End Sub
 

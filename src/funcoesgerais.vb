@@ -279,9 +279,7 @@ Module funcoesgerais
         TodosArquivos = diretorio.GetFiles("*.xml")
 
         For i = 0 To TodosArquivos.Length - 1
-            ' GetValue returns Object, so the assignment to FileInfo relies on implicit
-            ' conversion.
-            arquivo = TodosArquivos.GetValue(i)
+            arquivo = TodosArquivos(i)
             arq = arquivo.Name
             ' Excludes the server file and a file with an empty base name. Names are added with
             ' their ".xml" extension, which carregalistaemails expects when it builds the path.
@@ -350,16 +348,11 @@ Module funcoesgerais
             ' Cria o leitor do arquivo da lista.
             Dim xmlreader As New Xml.XmlTextReader(caminholista)
 
-            Dim lstarquivo As New ArrayList
-            Dim invalido As Boolean = False
-
             ' contador drives a positional state machine. 0 means waiting for a Codigo attribute.
             ' 1 to 7 count the text nodes of the current record. After the seventh text node the
             ' item is added and the count returns to 0.
             Dim contador As Integer = 0
-            Dim email As String = ""
             Dim codigo As String = ""
-            Dim nomecliente As String = ""
             ' Field order must match the element order written by salvalistaemailsxml: Email,
             ' Responsavel, Palavras, datacadastro, status, CEP, Telefone. Element names are never
             ' checked.
@@ -376,7 +369,6 @@ Module funcoesgerais
                             ' element's namespace, so it is read back here as the xmlns attribute.
                             If xmlreader.HasAttributes() Then
                                 While xmlreader.MoveToNextAttribute()
-                                    lstarquivo.Add(xmlreader.Value)
 
                                     ' Only the first attribute is taken as the code. Later
                                     ' attributes on the same element are ignored because contador
@@ -477,7 +469,6 @@ Module funcoesgerais
                                 End If
                             End If
 
-                            lstarquivo.Add(xmlreader.Value)
                     End Select
 
                 Loop
@@ -711,20 +702,14 @@ Module funcoesgerais
             ' Cria o leitor do arquivo de servidores.
             Dim xmlreader As New Xml.XmlTextReader(caminholista)
 
-            Dim lstarquivo As New ArrayList
-            Dim invalido As Boolean = False
-
             Dim contador As Integer = 0
-            Dim email As String = ""
             Dim codigo As String = ""
-            Dim nomecliente As String = ""
             Dim novoitem As New ListViewItem
             Do While xmlreader.Read
                 Select Case xmlreader.NodeType
                     Case XmlNodeType.Element
                         If xmlreader.HasAttributes() Then
                             While xmlreader.MoveToNextAttribute()
-                                lstarquivo.Add(xmlreader.Value)
 
                                 If contador = 0 Then
                                     'codigo
@@ -851,7 +836,6 @@ Module funcoesgerais
                             End If
                         End If
 
-                        lstarquivo.Add(xmlreader.Value)
                 End Select
 
             Loop
@@ -885,7 +869,6 @@ Module funcoesgerais
 
         ' Release resources
         WebResponseObject.Close()
-        WebResponseObject = Nothing
 
         Return textoretornado
     End Function
@@ -1009,11 +992,11 @@ Module funcoesgerais
             mnomebasedados = Crypto.Decrypt(mnomebasedados)
         End If
 
-        ' Format(5.0, "0#") gives "05". SqlClient reads that as a 5-second connect timeout.
+        ' Format(5, "0#") gives "05". SqlClient reads that as a 5-second connect timeout.
         Const tempovalido As Int64 = 5
         ' Key 03 fills Database and key 04 fills Password, with SQL authentication because
         ' Trusted_Connection is False.
-        Dim str As String = "Server=" + mservidor + ";Database=" + mnomebasedados + ";User ID=" + museracesso + ";Password=" + msenhaacesso + ";Trusted_Connection=False;Connect Timeout=" & Format(Convert.ToDouble(tempovalido), "0#")
+        Dim str As String = "Server=" + mservidor + ";Database=" + mnomebasedados + ";User ID=" + museracesso + ";Password=" + msenhaacesso + ";Trusted_Connection=False;Connect Timeout=" & Format(tempovalido, "0#")
         Return str
     End Function
 
@@ -1049,7 +1032,6 @@ Module funcoesgerais
     ''' </summary>
     Public Function CarregadadosSMTPlidosdoservidor(ByVal arquivoiniservidor As String) As Boolean
         Try
-            Dim ArquivoINI As String = App_Path() & "config.ini"
             Dim mservidor As String = INI.lerINI("SM1", "01", arquivoiniservidor)
             Dim museracesso As String = INI.lerINI("SM1", "02", arquivoiniservidor)
             Dim mportasmtp As String = INI.lerINI("SM1", "03", arquivoiniservidor)
@@ -1106,7 +1088,7 @@ Module funcoesgerais
 
 
         Const tempovalido As Int64 = 5
-        Dim str As String = "Server=" + mservidor + ";Database=" + mnomebasedados + ";User ID=" + museracesso + ";Password=" + msenhaacesso + ";Trusted_Connection=False;Connect Timeout=" & Format(Convert.ToDouble(tempovalido), "0#")
+        Dim str As String = "Server=" + mservidor + ";Database=" + mnomebasedados + ";User ID=" + museracesso + ";Password=" + msenhaacesso + ";Trusted_Connection=False;Connect Timeout=" & Format(tempovalido, "0#")
         Return str
     End Function
 
@@ -1118,35 +1100,35 @@ Module funcoesgerais
     Public Sub configuracoespadraodosistema(ByVal mensagem As Boolean)
         Dim ArquivoINI As String = App_Path() & "config.ini"
         'configurando opcoes padroes do sistema
-        Dim tmp2(200) As Boolean
-        Dim TMP3(200) As Integer
-        Dim tmp4(200) As String
+        Dim opcaopadrao(200) As Boolean
+        Dim intpadrao(200) As Integer
+        Dim textopadrao(200) As String
 
-        tmp2(1) = False
-        tmp2(2) = True
-        tmp2(3) = False
-        tmp2(4) = False
-        tmp2(5) = False
-        tmp2(6) = True 'mostra splash
-        tmp2(7) = True 'redimensiona 
-        tmp2(8) = True
-        tmp2(9) = False
+        opcaopadrao(1) = False
+        opcaopadrao(2) = True
+        opcaopadrao(3) = False
+        opcaopadrao(4) = False
+        opcaopadrao(5) = False
+        opcaopadrao(6) = True 'mostra splash
+        opcaopadrao(7) = True 'redimensiona 
+        opcaopadrao(8) = True
+        opcaopadrao(9) = False
 
         Dim cont1 As Integer
         For cont1 = 1 To 9
             ' Format(cont1, "0#") gives two-digit keys "01" to "09".
-            INI.escreveINI("Geral", Format(cont1, "0#"), tmp2(cont1), ArquivoINI)
+            INI.escreveINI("Geral", Format(cont1, "0#"), opcaopadrao(cont1), ArquivoINI)
         Next
 
-        TMP3(1) = 60
+        intpadrao(1) = 60
         For cont1 = 1 To 1
-            INI.escreveINI("Opcoes", Format(cont1, "0#"), TMP3(cont1), ArquivoINI)
+            INI.escreveINI("Opcoes", Format(cont1, "0#"), intpadrao(cont1), ArquivoINI)
         Next
 
         ' The default text option 01 is the user's Documents folder.
-        tmp4(1) = Environment.GetFolderPath(Environment.SpecialFolder.Personal) 'o padrão é o meu doc
+        textopadrao(1) = Environment.GetFolderPath(Environment.SpecialFolder.Personal) 'o padrão é o meu doc
         For cont1 = 1 To 1
-            INI.escreveINI("OpcoesTexto", Format(cont1, "0#"), tmp4(cont1), ArquivoINI)
+            INI.escreveINI("OpcoesTexto", Format(cont1, "0#"), textopadrao(cont1), ArquivoINI)
         Next
         INI.escreveINI("OpcoesTexto", "EMAILPADRAO", "", ArquivoINI)
         If mensagem = True Then
@@ -1240,10 +1222,7 @@ Module funcoesgerais
     ''' Selects all text in the box, for example so a focused field can be overwritten at once.
     ''' </summary>
     Public Sub Selecionatudo(ByVal caixatexto As TextBox)
-        Dim txt As TextBox
-        txt = caixatexto
-        txt.SelectAll()
-        txt = Nothing
+        caixatexto.SelectAll()
     End Sub
 
     ''' <summary>
@@ -1274,10 +1253,7 @@ Module funcoesgerais
     ''' Same as Selecionatudo, for a MaskedTextBox.
     ''' </summary>
     Public Sub SelecionatudoMask(ByVal caixatexto As MaskedTextBox)
-        Dim txt As MaskedTextBox
-        txt = caixatexto
-        txt.SelectAll()
-        txt = Nothing
+        caixatexto.SelectAll()
     End Sub
 
     ''' <summary>
