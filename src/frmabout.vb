@@ -1,6 +1,5 @@
 Imports System.Net
 Imports System.ComponentModel
-Imports System.Data.OleDb
 Imports System.IO
 Imports System.IO.Path
 Imports System.Timers
@@ -11,8 +10,6 @@ Public Class frmabout
     Private wc As WebClient
     Private caminhoarquivozipadodestino As String = ""
     Private Sub OnDownloadProgressChanged(ByVal sender As Object, ByVal e As DownloadProgressChangedEventArgs)
-        Dim totalbytes As Long = e.TotalBytesToReceive
-        Dim totalbytesrecebido As Long = e.BytesReceived
         Dim percent As Integer = e.ProgressPercentage
         ProgressBar1.Value = percent
         ProgressBar2.Value = percent
@@ -31,7 +28,7 @@ Public Class frmabout
                 frmprincipal.Show()
             Else
                 If frameatualiza.Visible Then
-                    If MsgBox("O Pacote de Atualização foi Baixado com Sucesso!" + Chr(13) + "Avance a instalação até sua Conclusão." + Chr(13) + "O Sistema será Finalizado!", MsgBoxStyle.Information + MsgBoxStyle.OkCancel, nomeaplicativo) = MsgBoxResult.Ok Then
+                    If MsgBox("O Pacote de Atualização foi Baixado com Sucesso!" + vbCr + "Avance a instalação até sua Conclusão." + vbCr + "O Sistema será Finalizado!", MsgBoxStyle.Information + MsgBoxStyle.OkCancel, nomeaplicativo) = MsgBoxResult.Ok Then
                         System.Diagnostics.Process.Start(caminhoarquivozipadodestino)
                         End
                     Else
@@ -75,8 +72,6 @@ Public Class frmabout
     Private Sub Decompress(ByVal fileToDecompress As FileInfo,
                                 ByVal newFileName As String)
         Using originalFileStream As FileStream = fileToDecompress.OpenRead()
-            Dim currentFileName As String = fileToDecompress.FullName
-
             Using decompressedFileStream As FileStream = File.Create(newFileName)
                 Using decompressionStream As New GZipStream(originalFileStream,
                         CompressionMode.Decompress)
@@ -165,16 +160,9 @@ Public Class frmabout
     End Sub
     Private Sub AboutBox1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Set the title of the form.
-        Dim ApplicationTitle As String
-        If My.Application.Info.Title <> "" Then
-            ApplicationTitle = My.Application.Info.Title
-        Else
-            ApplicationTitle = System.IO.Path.GetFileNameWithoutExtension(My.Application.Info.AssemblyName)
-        End If
         Me.Text = "Sobre o Aplicativo " + nomeaplicativo
 
         lblnomeaplicativo.Text = nomeaplicativo
-        lblversao.Text = lblversao.Text
         If frmprincipal.lblid.Text = "ID-DO-ADMINISTRADOR" Then
             cmdgravaversaoservidor.Visible = True
             cmdrelatoriosolicitacoes.Visible = True
@@ -260,8 +248,7 @@ Public Class frmabout
         End If
 
         For k = 0 To listavendas.Items.Count - 1
-            Dim lsvitem As New ListViewItem
-            lsvitem = listavendas.Items(k)
+            Dim lsvitem As ListViewItem = listavendas.Items(k)
             Dim linhaitem As String = Espacoaesquerda(lsvitem.Text, 8, " ") + " " + Espacoaesquerda(lsvitem.SubItems(1).Text, 14, " ") + _
                                               " " + Espacoaesquerda(lsvitem.SubItems(2).Text, 8, " ") + " " + Espacoaesquerda(lsvitem.SubItems(3).Text, 30, " ") + _
                                               " " + Espacoaesquerda(lsvitem.SubItems(4).Text, 40, " ") + _
@@ -313,7 +300,7 @@ Public Class frmabout
 
         If dadosemail.verificaseemailsexiste(busca) Then
             If removeemaildoservidorprincipal(busca) Then
-                MsgBox("E-mail Removido com Sucesso!" + Chr(13) + busca, MsgBoxStyle.Information, nomeaplicativo)
+                MsgBox("E-mail Removido com Sucesso!" + vbCr + busca, MsgBoxStyle.Information, nomeaplicativo)
             End If
         Else
             MsgBox("E-mail: " + busca + " , não encontrado no servidor!", MsgBoxStyle.Information, nomeaplicativo)
@@ -330,7 +317,7 @@ Public Class frmabout
 
         If dadosemail.verificaseemailsexiste(busca) Then
             If alterastatusemailservidorprincipal(busca) Then
-                MsgBox("Status (INATIVO) alterado com Sucesso!" + Chr(13) + busca, MsgBoxStyle.Information, nomeaplicativo)
+                MsgBox("Status (INATIVO) alterado com Sucesso!" + vbCr + busca, MsgBoxStyle.Information, nomeaplicativo)
             End If
         Else
             MsgBox("E-mail: " + busca + " , não encontrado no servidor!", MsgBoxStyle.Information, nomeaplicativo)
@@ -349,13 +336,12 @@ Public Class frmabout
 
 
         If listaemailsservidor.Items.Count = 0 Then
-            MsgBox("E-mail Não encontrado!" + Chr(13) + "Busca:" + busca, MsgBoxStyle.Information + MsgBoxStyle.OkOnly, nomeaplicativo)
+            MsgBox("E-mail Não encontrado!" + vbCr + "Busca:" + busca, MsgBoxStyle.Information + MsgBoxStyle.OkOnly, nomeaplicativo)
             Exit Sub
         End If
         Dim strnota As String
         Dim strlinha As String = "-------------------------------------------------------------------------"
         Dim caminhorelatoriosolicitoes As String = retornacaminhopadrao() + "\solicitacoes" + Format(Now, "dd_MM_yyyy_HH_mm_ss") + ".rtf"
-        Dim retornadadossolicitacoes As New Dadossolicitacoes
 
         strnota = ""
         strnota += vbCrLf
@@ -365,8 +351,7 @@ Public Class frmabout
 
 
         For k = 0 To listaemailsservidor.Items.Count - 1
-            Dim lsvitem As New ListViewItem
-            lsvitem = listaemailsservidor.Items(k)
+            Dim lsvitem As ListViewItem = listaemailsservidor.Items(k)
             Dim linhaitem As String = Espacoaesquerda(lsvitem.Text, 8, " ") + " " + Espacoaesquerda(lsvitem.SubItems(1).Text, 14, " ") + _
                                               " " + lsvitem.SubItems(2).Text + vbCrLf + Espacoaesquerda(lsvitem.SubItems(3).Text, 30, " ") + _
                                               " " + Espacoaesquerda(lsvitem.SubItems(4).Text, 40, " ") + _

@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.Text
-Imports System.Text.RegularExpressions
 
 Partial Public Class frmcadastroemails
     Inherits System.Windows.Forms.Form
@@ -39,7 +38,6 @@ Partial Public Class frmcadastroemails
 
         Dim novocodigo As String = 0
         Dim nomelista As String = combonomelista.Text
-        Dim itemExistente As System.Windows.Forms.ListViewItem
 
         If lblcodigo.Text = "NOVO REGISTRO" Then
             novocodigo = retornanovocodigoemail(nomelista, listaemails)
@@ -186,8 +184,7 @@ Partial Public Class frmcadastroemails
     Private Sub Preenchedadosemails(ByVal codigoemail As String, ByVal listaemails As ListView)
         For index As Integer = 0 To listaemails.Items.Count - 1
             If Convert.ToInt64(listaemails.Items(index).Text) = Convert.ToInt64(codigoemail) Then
-                Dim itemExistente As New System.Windows.Forms.ListViewItem
-                itemExistente = listaemails.Items(index)
+                Dim itemExistente As System.Windows.Forms.ListViewItem = listaemails.Items(index)
                 'ADICIONA OS DADOS
                 lblcodigo.Text = itemExistente.Text
                 txtemail.Text = itemExistente.SubItems(1).Text
@@ -254,7 +251,6 @@ Partial Public Class frmcadastroemails
     Private Sub cmdimportalista_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdimportalista.Click
 
         Dim opendlg As New OpenFileDialog()
-        Dim lista As String
 
         With opendlg
             .Title = "Selecione Arquivo Contendo Lista de Emails"
@@ -272,7 +268,6 @@ Partial Public Class frmcadastroemails
         If optopcaolista1.Checked Then nomelista = combonomelista2.Text
 
         Dim caminhoarquivo As String = opendlg.FileName
-        Dim ExpressaoRegular As New Regex("\r\n") 'SEPARAA AS QUEBRAS EM UMA LISTA
         Dim cultura As New System.Globalization.CultureInfo("pt-BR")
         Dim codigolista As Integer = 0
 
@@ -296,7 +291,7 @@ Partial Public Class frmcadastroemails
             ' Replace do not fail. Null characters are stripped from this first line only.
             If linha Is Nothing Then linha = ""
             linha = linha.Trim
-            linha = linha.Replace(Chr(0), "")
+            linha = linha.Replace(vbNullChar, "")
 
             If linha <> vbNullString Then
                 If InStr(linha, "@") = 0 Then
@@ -326,7 +321,7 @@ Partial Public Class frmcadastroemails
             ' are added as read, without trimming.
             While Not IsNothing(linha)
 
-                Dim novocliente As New ListViewItem
+                Dim novocliente As ListViewItem
                 linha = arqtexto.ReadLine
 
                 If Not IsNothing(linha) AndAlso linha.Trim <> "" Then
@@ -468,7 +463,6 @@ Partial Public Class frmcadastroemails
     ''' </summary>
     Private Sub cmdadquirepacote_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdadquirepacote.Click
 
-        Dim classebuscacompras As New Dadossolicitacoes
         ' With AcceptButton cleared, pressing Enter no longer clicks a default button on this
         ' form.
         Me.AcceptButton = Nothing
@@ -516,7 +510,7 @@ Partial Public Class frmcadastroemails
             ' The segment package needs at least 330 matching addresses. On success, listaemails3
             ' holds the found addresses, and the search words and target list name are stored
             ' through gravaropcaotextopadrao.
-            Dim disponiveis As Boolean = veriticadisponibilidadedeemails(CInt("330"))
+            Dim disponiveis As Boolean = veriticadisponibilidadedeemails(330)
             'VERIFICA SE ATUALMENTE EXISTE QUANTIDADE SUFICIENTE DE EMAILS PARA COMPRA
             If disponiveis = True Then
                 lbltotallista3.Text = listaemails3.Items.Count
@@ -596,8 +590,7 @@ Partial Public Class frmcadastroemails
         listaemails3.Items.Clear()
         ' Clone is needed because a ListViewItem can belong to only one ListView at a time.
         For i As Integer = 0 To listatemporaria.Items.Count - 1
-            Dim itemexistente As New System.Windows.Forms.ListViewItem
-            itemexistente = listatemporaria.Items(i)
+            Dim itemexistente As System.Windows.Forms.ListViewItem = listatemporaria.Items(i)
             listaemails3.Items.Add(itemexistente.Clone)
         Next
 
@@ -608,8 +601,7 @@ Partial Public Class frmcadastroemails
             carregalistaemails(combonomelista3.Text, listaemails, "", True)
             Dim totalantesdalistaatual As Integer = listaemails.Items.Count
             For index As Integer = 0 To listaemails3.Items.Count - 1
-                Dim itemexistente As New System.Windows.Forms.ListViewItem
-                itemexistente = listaemails3.Items(index)
+                Dim itemexistente As System.Windows.Forms.ListViewItem = listaemails3.Items(index)
                 Dim emaillido As String = itemexistente.SubItems(1).Text
                 Dim existemail As Boolean = verificaseexisteemailnalista(listaemails, emaillido)
                 If Not existemail = True Then

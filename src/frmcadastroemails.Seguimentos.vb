@@ -49,9 +49,7 @@ Partial Public Class frmcadastroemails
             ' Checked items are joined in list order, so checking A, B and C gives "A + B + C".
             For i As Integer = 0 To listaseguimentos.Items.Count - 1
                 If listaseguimentos.Items(i).Checked Then
-                    Dim listaseleciona As New ListViewItem
-
-                    listaseleciona = listaseguimentos.Items(i)
+                    Dim listaseleciona As ListViewItem = listaseguimentos.Items(i)
 
                     If listaassuntos <> "" Then
                         listaassuntos += " + " + listaseleciona.Text

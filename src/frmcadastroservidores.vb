@@ -4,7 +4,6 @@
 ''' "NOVO CADASTRO", which every button handler checks to tell new from existing.
 ''' </summary>
 Public Class frmcadastroservidores
-    Dim posicaocadastro As Integer = 0
 
     ''' <summary>
     ''' Entry point: shows the main panel, fills the list from servidores.xml, then opens a blank
@@ -68,11 +67,8 @@ Public Class frmcadastroservidores
         ' From here the subitem order fixes the column index for each field. Preenchedadosservidor
         ' reads them back by index 1 to 13, so the two orders must stay in step.
         itemnovoservidor.SubItems.Add(Me.lbldatacadastro.Text)
-        Dim S As String = txtsenhasmtp.Text
-        Dim C As String
         ' Only the encrypted form of the password is put in the list and the file.
-        C = Crypto.Encrypt(S)
-        itemnovoservidor.SubItems.Add(C)
+        itemnovoservidor.SubItems.Add(Crypto.Encrypt(txtsenhasmtp.Text))
         itemnovoservidor.SubItems.Add(Me.txttempo.Text)
         itemnovoservidor.SubItems.Add(Me.txtmaxemails.Text)
         itemnovoservidor.SubItems.Add(Me.txtpop3.Text)
@@ -136,8 +132,7 @@ Public Class frmcadastroservidores
     ''' </summary>
     Private Sub cmdabrecadastro_Click(sender As Object, e As EventArgs) Handles cmdabrecadastro.Click
         If Me.listaservidores.SelectedItems.Count = 0 Then Exit Sub
-        Dim itemenviado As New System.Windows.Forms.ListViewItem()
-        itemenviado = Me.listaservidores.SelectedItems.Item(0) 'captura o valor do item
+        Dim itemenviado As System.Windows.Forms.ListViewItem = Me.listaservidores.SelectedItems.Item(0) 'captura o valor do item
         Dim CODIGOPROCURADO As String = itemenviado.Text
         If Preenchedadosservidor(CODIGOPROCURADO, Me.listaservidores) Then
             Me.framelistaservidores.Visible = False
@@ -177,8 +172,7 @@ Public Class frmcadastroservidores
     Private Function Preenchedadosservidor(ByVal codigoservidor As String, ByVal listaservidores As System.Windows.Forms.ListView) As Boolean
         For X = 0 To listaservidores.Items.Count - 1 Step 1
             If Convert.ToInt64(listaservidores.Items.Item(X).Text) = Convert.ToInt64(codigoservidor) Then
-                Dim ITEMSELECIONADO As New System.Windows.Forms.ListViewItem()
-                ITEMSELECIONADO = listaservidores.Items.Item(X)
+                Dim ITEMSELECIONADO As System.Windows.Forms.ListViewItem = listaservidores.Items.Item(X)
                 Me.lblcodigo.Text = ITEMSELECIONADO.Text
                 Me.txtservidor.Text = ITEMSELECIONADO.SubItems.Item(1).Text
                 Me.txtservidorsmtp.Text = ITEMSELECIONADO.SubItems.Item(2).Text
@@ -248,7 +242,7 @@ Public Class frmcadastroservidores
             Exit Sub
         End If
         Dim caminhoservarquivoservidor As String = funcoesgerais.retornacaminhopadrao & "\servidores.xml"
-        If MsgBox("Deseja realmente EXCLUIR o SERVIDOR abaixo ?" & Chr(13) & Me.txtservidor.Text, MsgBoxStyle.Information + vbYesNo, funcoesgerais.nomeaplicativo) = vbYes Then
+        If MsgBox("Deseja realmente EXCLUIR o SERVIDOR abaixo ?" & vbCr & Me.txtservidor.Text, MsgBoxStyle.Information + vbYesNo, funcoesgerais.nomeaplicativo) = vbYes Then
             If ExcluirCadastroservidor(Me.lblcodigo.Text, Me.listaservidores) Then
                 funcoesgerais.salvalistaservidoresxml(caminhoservarquivoservidor, False, Me.listaservidores)
                 Call adicionarregistroservidor() 'inserir um registro

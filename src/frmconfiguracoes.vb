@@ -65,7 +65,7 @@ Friend Class frmconfiguracoes
 
 
         Dim confirmasalva As Integer
-        confirmasalva = MsgBox("Configurações Gravadas com Sucesso!" + Chr(13) + "Deseja Abandonar esta janela?", vbYesNo + vbQuestion, nomeaplicativo)
+        confirmasalva = MsgBox("Configurações Gravadas com Sucesso!" + vbCr + "Deseja Abandonar esta janela?", vbYesNo + vbQuestion, nomeaplicativo)
 
         If confirmasalva = vbYes Then
             frmprincipal.barraprincipal.Visible = True

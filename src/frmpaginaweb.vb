@@ -73,7 +73,7 @@ Public Class frmpaginaweb
             Return True
         Catch ex As Exception
             If InStr(Err.Description, "BadRequest") > 0 Then
-                MsgBox("Erro ao Requisitar Pagamento!" & Chr(13) & "1) - Verifique os dados inseridos" & Chr(13) & "2) - Verifique se está Conectado à Internet", MsgBoxStyle.Information, nomeaplicativo)
+                MsgBox("Erro ao Requisitar Pagamento!" & vbCr & "1) - Verifique os dados inseridos" & vbCr & "2) - Verifique se está Conectado à Internet", MsgBoxStyle.Information, nomeaplicativo)
                 frmcadastroemails.framepaginaweb.Visible = False
                 frmcadastroemails.frameadquirepacote.Visible = True
                 frmcadastroemails.framecadastroemails.Visible = False

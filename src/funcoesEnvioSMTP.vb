@@ -98,10 +98,9 @@ ReenviaEmailSMTP:
                     e_mail.Body &= "<" & "html><body><img src=""cid:@@IMAGE@@""/><br></body></html>"
 
                     Dim contentid As String = Path.GetFileName(imagemnocorpo).Replace(".", "")
-                    Dim fullpathToImage As String = imagemnocorpo
 
                     Dim inLineImage As System.Net.Mail.Attachment
-                    inLineImage = New System.Net.Mail.Attachment(fullpathToImage)
+                    inLineImage = New System.Net.Mail.Attachment(imagemnocorpo)
                     inLineImage.ContentDisposition.Inline = True
                     inLineImage.ContentDisposition.DispositionType = System.Net.Mime.DispositionTypeNames.Inline
                     inLineImage.ContentId = contentid
@@ -178,7 +177,6 @@ ReenviaEmailSMTP:
             Smtp_Server.Port = CInt(portasmtp)
             Smtp_Server.Host = servidorsmtp
             Smtp_Server.EnableSsl = True
-            e_mail = New MailMessage()
             e_mail.From = New MailAddress(usuariosmtp)
             e_mail.CC.Add("sac@buscaemails.example")
             e_mail.To.Add(destinatario)
@@ -221,7 +219,6 @@ ReenviaEmailSMTP:
             Smtp_Server.Port = CInt(portasmtp)
             Smtp_Server.Host = servidorsmtp
             Smtp_Server.EnableSsl = True
-            e_mail = New MailMessage()
             ' The caller's emailrementente is the sender only when utilizaremetente is set and the
             ' address is not empty; otherwise the SMTP user is.
             If utilizaremetente Then
@@ -264,10 +261,9 @@ ReenviaEmailSMTP:
                     e_mail.Body &= "<" & "html><body><img src=""cid:@@IMAGE@@""/><br></body></html>"
 
                     Dim contentid As String = Path.GetFileName(imagemnocorpo).Replace(".", "")
-                    Dim fullpathToImage As String = imagemnocorpo
 
                     Dim inLineImage As System.Net.Mail.Attachment
-                    inLineImage = New System.Net.Mail.Attachment(fullpathToImage)
+                    inLineImage = New System.Net.Mail.Attachment(imagemnocorpo)
                     inLineImage.ContentDisposition.Inline = True
                     inLineImage.ContentDisposition.DispositionType = System.Net.Mime.DispositionTypeNames.Inline
                     inLineImage.ContentId = contentid
