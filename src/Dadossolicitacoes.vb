@@ -362,7 +362,7 @@ Public Class Dadossolicitacoes
     Public Function retornamemo02solicitacoes(codigosolicitacoe As String) As String
         Dim objDt As New DataTable
         Dim objDs As New DataSet
-        Dim idmemo02 As String = ""
+        Dim memo02 As String = ""
 
         strInstrucao = "SELECT * FROM solicitacoes where codigo = @codigo"
         objCommand.CommandText = strInstrucao
@@ -384,10 +384,10 @@ Public Class Dadossolicitacoes
             ' Only the value from the last matching row is kept.
             For Each row As DataRow In objDt.Rows
 
-                idmemo02 = row("memo02").ToString
+                memo02 = row("memo02").ToString
 
             Next
-            Return Crypto.Decrypt(idmemo02)
+            Return Crypto.Decrypt(memo02)
         End If
     End Function
 

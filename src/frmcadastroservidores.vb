@@ -47,7 +47,7 @@ Public Class frmcadastroservidores
         ' Holds the code as a string. An existing record keeps its code; a new one gets a code
         ' computed from the current list.
         Dim codigoregistro As String = 0
-        Dim caminhoservarquivoservidores = funcoesgerais.retornacaminhopadrao & "\servidores.xml"
+        Dim caminhoservidores = funcoesgerais.retornacaminhopadrao & "\servidores.xml"
         If Me.lblcodigo.Text = "NOVO CADASTRO" Then
             codigoregistro = funcoesgerais.retornanovocodigoservidor(Me.listaservidores)
         Else
@@ -91,7 +91,7 @@ Public Class frmcadastroservidores
         Me.listaservidores.Items.Add(itemnovoservidor)
         ' The label takes the new code only if the write succeeds. If it fails, the row stays in
         ' the list and the label still reads "NOVO CADASTRO".
-        If funcoesgerais.salvalistaservidoresxml(caminhoservarquivoservidores, False, Me.listaservidores) Then
+        If funcoesgerais.salvalistaservidoresxml(caminhoservidores, False, Me.listaservidores) Then
             Me.lblcodigo.Text = itemnovoservidor.Text 'retorna o nome codigo do servidor
             frmprincipal.statusservidor.Text = "Servidor Cadastrado com Sucesso!"
         End If
@@ -146,8 +146,8 @@ Public Class frmcadastroservidores
     ''' </summary>
     Private Sub cmdvoltacadastro_Click(sender As Object, e As EventArgs) Handles cmdvoltacadastro.Click
         EpError.Clear()
-        Dim caminhoralista As String = funcoesgerais.retornacaminhopadrao & "\servidores.xml"
-        If Me.listaservidores.Items.Count = 0 Then funcoesgerais.carregalistaservidores(caminhoralista, Me.listaservidores, "")
+        Dim caminhoservidores As String = funcoesgerais.retornacaminhopadrao & "\servidores.xml"
+        If Me.listaservidores.Items.Count = 0 Then funcoesgerais.carregalistaservidores(caminhoservidores, Me.listaservidores, "")
 
         If Val(Me.lblcodigo.Text) = 1 Then
             MsgBox("Primeiro Registro!", MsgBoxStyle.Information, funcoesgerais.nomeaplicativo)
@@ -216,8 +216,8 @@ Public Class frmcadastroservidores
     ''' </summary>
     Private Sub cmdavancacadastro_Click(sender As Object, e As EventArgs) Handles cmdavancacadastro.Click
         EpError.Clear()
-        Dim caminhoralista As String = funcoesgerais.retornacaminhopadrao & "\servidores.xml"
-        If Me.listaservidores.Items.Count = 0 Then funcoesgerais.carregalistaservidores(caminhoralista, Me.listaservidores, "")
+        Dim caminhoservidores As String = funcoesgerais.retornacaminhopadrao & "\servidores.xml"
+        If Me.listaservidores.Items.Count = 0 Then funcoesgerais.carregalistaservidores(caminhoservidores, Me.listaservidores, "")
         If Me.lblcodigo.Text = "NOVO CADASTRO" Then
             Dim codigo As String = funcoesgerais.retornamaiorcodigodalista(Me.listaservidores)
             Call Preenchedadosservidor(codigo, Me.listaservidores)
@@ -241,10 +241,10 @@ Public Class frmcadastroservidores
             EpError.SetError(lblcodigo, "Não é possível excluir o registro atual!")
             Exit Sub
         End If
-        Dim caminhoservarquivoservidor As String = funcoesgerais.retornacaminhopadrao & "\servidores.xml"
+        Dim caminhoservidores As String = funcoesgerais.retornacaminhopadrao & "\servidores.xml"
         If MsgBox("Deseja realmente EXCLUIR o SERVIDOR abaixo ?" & vbCr & Me.txtservidor.Text, MsgBoxStyle.Information + vbYesNo, funcoesgerais.nomeaplicativo) = vbYes Then
             If ExcluirCadastroservidor(Me.lblcodigo.Text, Me.listaservidores) Then
-                funcoesgerais.salvalistaservidoresxml(caminhoservarquivoservidor, False, Me.listaservidores)
+                funcoesgerais.salvalistaservidoresxml(caminhoservidores, False, Me.listaservidores)
                 Call adicionarregistroservidor() 'inserir um registro
                 frmprincipal.statusservidor.Text = "SERVIDOR excluído com Sucesso!"
                 Exit Sub
@@ -258,11 +258,11 @@ Public Class frmcadastroservidores
     ''' Removes only the first row whose code matches numerically and returns True. It returns False
     ''' when nothing matches, for example on an empty list.
     ''' </summary>
-    Private Function ExcluirCadastroservidor(ByVal codigoservidor As String, ByVal listaservidors As System.Windows.Forms.ListView) As Boolean
-        For J = 0 To listaservidors.Items.Count - 1 Step 1
-            Dim codigotabela As String = listaservidors.Items.Item(J).Text
+    Private Function ExcluirCadastroservidor(ByVal codigoservidor As String, ByVal listaservidores As System.Windows.Forms.ListView) As Boolean
+        For J = 0 To listaservidores.Items.Count - 1 Step 1
+            Dim codigotabela As String = listaservidores.Items.Item(J).Text
             If Convert.ToInt64(codigotabela) = Convert.ToInt64(codigoservidor) Then
-                listaservidors.Items.Item(J).Remove()
+                listaservidores.Items.Item(J).Remove()
                 Return True
             End If
         Next J

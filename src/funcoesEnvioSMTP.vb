@@ -54,11 +54,11 @@ ReenviaEmailSMTP:
             ' otherwise the SMTP user is. Option 27 copies the message to whichever sender was
             ' chosen.
             If INI.retornaopcaopadrao("109") Then 'possui remente variado
-                Dim usuarioremententevariado As String
-                usuarioremententevariado = INI.retornaopcaotextopadrao("102")
-                If usuarioremententevariado <> "" Then
-                    e_mail.From = New MailAddress(usuarioremententevariado)
-                    If utilizaopcaodecopiaporemailseguro Then e_mail.CC.Add(usuarioremententevariado)
+                Dim usuarioremetentevariado As String
+                usuarioremetentevariado = INI.retornaopcaotextopadrao("102")
+                If usuarioremetentevariado <> "" Then
+                    e_mail.From = New MailAddress(usuarioremetentevariado)
+                    If utilizaopcaodecopiaporemailseguro Then e_mail.CC.Add(usuarioremetentevariado)
                 Else
                     e_mail.From = New MailAddress(usuariosmtp)
                     If utilizaopcaodecopiaporemailseguro Then e_mail.CC.Add(usuariosmtp)
@@ -196,7 +196,7 @@ ReenviaEmailSMTP:
 
     End Function
     'retorno = 0 erro ao enviar, 1 = sucesso ao enviar, 3 = Caixa de correio não disponível, 4 = Tempo Exedindo, 5 = falha na transação , 6 = Argumento fora do intervalo de valores válidos.
-    Public Function EnviarEmailSMTPcomservidor(ByVal assunto As String, ByVal corpodoemail As String, ByVal destinatario As String, ByVal formatohtml As Boolean, ByVal exibemsgbox As Boolean, ByVal imagemnocorpo As String, ByVal servidorsmtp As String, ByVal usuariosmtp As String, ByVal portasmtp As String, ByVal senhasmtp As String, ByVal utilizaremetente As Boolean, ByVal emailrementente As String, Optional ByVal listaanexos As ListView = Nothing) As Integer
+    Public Function EnviarEmailSMTPcomservidor(ByVal assunto As String, ByVal corpodoemail As String, ByVal destinatario As String, ByVal formatohtml As Boolean, ByVal exibemsgbox As Boolean, ByVal imagemnocorpo As String, ByVal servidorsmtp As String, ByVal usuariosmtp As String, ByVal portasmtp As String, ByVal senhasmtp As String, ByVal utilizaremetente As Boolean, ByVal emailremetente As String, Optional ByVal listaanexos As ListView = Nothing) As Integer
         ' This flag is fixed at False here, so none of the CC branches below add a copy.
         Dim utilizaopcaodecopiaporemailseguro As Boolean = False
         ' Nothing is read from INI; the caller supplies the server, user, port and password, and
@@ -219,12 +219,12 @@ ReenviaEmailSMTP:
             Smtp_Server.Port = CInt(portasmtp)
             Smtp_Server.Host = servidorsmtp
             Smtp_Server.EnableSsl = True
-            ' The caller's emailrementente is the sender only when utilizaremetente is set and the
+            ' The caller's emailremetente is the sender only when utilizaremetente is set and the
             ' address is not empty; otherwise the SMTP user is.
             If utilizaremetente Then
-                If emailrementente <> "" Then
-                    e_mail.From = New MailAddress(emailrementente)
-                    If utilizaopcaodecopiaporemailseguro Then e_mail.CC.Add(emailrementente)
+                If emailremetente <> "" Then
+                    e_mail.From = New MailAddress(emailremetente)
+                    If utilizaopcaodecopiaporemailseguro Then e_mail.CC.Add(emailremetente)
                 Else
                     e_mail.From = New MailAddress(usuariosmtp)
                     If utilizaopcaodecopiaporemailseguro Then e_mail.CC.Add(usuariosmtp)
