@@ -906,10 +906,10 @@ Module funcoesgerais
         listaemails.ListViewItemSorter = New ListViewItemComparer(0, Windows.Forms.SortOrder.Ascending)
         Dim contador As Integer
         For contador = listaemails.Items.Count - 1 To 0 Step -1
-            Dim codigoatual64 As Integer
-            codigoatual64 = Convert.ToInt64(listaemails.Items.Item(contador).Text)
-            If codigoatual64 < codigoprocurado Then
-                Return codigoatual64
+            Dim codigoitem As Integer
+            codigoitem = Convert.ToInt64(listaemails.Items.Item(contador).Text)
+            If codigoitem < codigoprocurado Then
+                Return codigoitem
             End If
         Next
         'SE NÃO encontrar, então retorne o próprio código que já é o menor da lista
@@ -927,17 +927,17 @@ Module funcoesgerais
         listaemails.ListViewItemSorter = New ListViewItemComparer(0, Windows.Forms.SortOrder.Ascending)
         Dim contador As Integer
         For contador = 0 To listaemails.Items.Count - 1
-            Dim codigoatual64 As Integer
-            codigoatual64 = Convert.ToInt64(listaemails.Items.Item(contador).Text)
-            If codigoatual64 = codigoprocurado Then
+            Dim codigoitem As Integer
+            codigoitem = Convert.ToInt64(listaemails.Items.Item(contador).Text)
+            If codigoitem = codigoprocurado Then
                 'AQUI CHEGOU AO LIMITE DA LISTA
                 If contador = listaemails.Items.Count - 1 Then
-                    Return codigoatual64 'VOLTA A PROPRIA PESSOA QUE ESTAVA SENDO EXCLUIDA, POIS JÁ É O ÚLTIMO
+                    Return codigoitem 'VOLTA A PROPRIA PESSOA QUE ESTAVA SENDO EXCLUIDA, POIS JÁ É O ÚLTIMO
                 Else
                     ' The next item's text is converted to Integer, so padding is dropped from the
                     ' returned value.
-                    codigoatual64 = listaemails.Items.Item(contador + 1).Text
-                    Return codigoatual64
+                    codigoitem = listaemails.Items.Item(contador + 1).Text
+                    Return codigoitem
                 End If
             End If
         Next
