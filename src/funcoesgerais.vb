@@ -292,10 +292,9 @@ Module funcoesgerais
         If combonomelista.Items.Count = 0 Then
             'adiciona pelo menos uma lista para edição
             combonomelista.Items.Add("Lista_de_Emails")
-            combonomelista.SelectedIndex = 0
         End If
 
-        ' With one or more files the first one is selected.
+        ' The first entry, a file or the default name, is selected.
         If combonomelista.Items.Count > 0 Then
             combonomelista.SelectedIndex = 0
         End If
